@@ -1,0 +1,4 @@
+Partial Class Tab
+    Inherits System.Windows.Forms.UserControl
+
+End Class

@@ -1,0 +1,4 @@
+Partial Class TabD
+    Inherits System.Windows.Forms.UserControl
+
+End Class
