@@ -288,6 +288,7 @@ Partial Public Class NJA000G02
             ' a DrawItem handler.
             TabControl1.DrawMode = TabDrawMode.OwnerDrawFixed
             TabControl1.ItemSize = New Size(90, 30)
+            bCheckFlg = True
             dsYosiki = New Tdataset()
             If IO.File.Exists(filePath) Then
                 Dim errNumber As Integer = LoadFromBinaryFile(filePath, dsYosiki)

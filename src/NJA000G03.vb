@@ -91,6 +91,7 @@ Public Class NJA000G03
             ' Height 30 leaves room for the two-line caption, with the insured number on the first
             ' line and the name on the second.
             TabControl1.ItemSize = New Size(90, 30)
+            bCheckFlg = True
 
             If dsDoct Is Nothing Then
                 dsDoct = New Tdataset

@@ -251,7 +251,7 @@ Partial Public Class Tab
             Case 3, 5
                 If (Not Char.IsDigit(e.KeyChar)) AndAlso
                     e.KeyChar <> ControlChars.Back AndAlso
-                    e.KeyChar <> ControlChars.Del Then
+                    e.KeyChar <> ChrW(&H7F) Then
 
                     e.Handled = True
                 Else
@@ -265,7 +265,7 @@ Partial Public Class Tab
             Case 2, 4, 6
                 If (Not Char.IsDigit(e.KeyChar)) AndAlso
                     e.KeyChar <> ControlChars.Back AndAlso
-                    e.KeyChar <> ControlChars.Del AndAlso
+                    e.KeyChar <> ChrW(&H7F) AndAlso
                     e.KeyChar <> "-" Then
 
                     e.Handled = True
@@ -279,7 +279,7 @@ Partial Public Class Tab
             Case 1
                 If (Not Char.IsLetterOrDigit(e.KeyChar)) AndAlso
                     e.KeyChar <> ControlChars.Back AndAlso
-                    e.KeyChar <> ControlChars.Del Then
+                    e.KeyChar <> ChrW(&H7F) Then
 
                     e.Handled = True
                 Else

@@ -1,0 +1,26 @@
+Imports System.IO
+
+Public Class StartTests
+    <Fact>
+    Public Sub Start_MakesTheFoldersAndOpensTheScreenThatNJA01xmlNames_CloseRemembersIt()
+        Dim home As String = Path.Combine(Path.GetTempPath(), "nja01-" & Guid.NewGuid().ToString("N"))
+        Directory.CreateDirectory(home)
+        File.WriteAllText(Path.Combine(home, "NJA01.xml"), "<StartWindow>2</StartWindow>")
+        Dim program As Process = Desktop.Launch(home)
+        Try
+            Dim screen As IntPtr = Desktop.WaitWindow("介護保険　主治医意見書料請求書")
+            For Each folder As String In {"YosikiData", "YosikiSeikyu", "DoctData", "DoctSeikyu"}
+                Assert.True(Directory.Exists(Path.Combine(home, "share", "NJA01", folder)), folder)
+            Next
+            Assert.True(Directory.Exists(Path.Combine(home, "Desktop", common.ProcName)))
+
+            Desktop.CloseWindow(screen)
+            Desktop.PressEnter("確認")
+            Assert.True(program.WaitForExit(30000))
+            Assert.True(File.Exists(Path.Combine(home, "share", "NJA01", "DoctData", "DoctData.dat")))
+            Assert.Equal("2", XDocument.Load(Path.Combine(home, "NJA01.xml")).Root.Value)
+        Finally
+            If Not program.HasExited Then program.Kill()
+        End Try
+    End Sub
+End Class
