@@ -24,3 +24,16 @@ Public Class StartTests
         End Try
     End Sub
 End Class
+
+Public Class SwitchTests
+    Inherits ProgramTest
+
+    <Fact>
+    Public Sub Kirikae_SwitchesBetweenTheScreens()
+        Ui.Run(Sub() NJA000G02.DefInstance.btnKirikae.PerformClick())
+        Assert.True(Ui.Run(Function() NJA000G03.DefInstance.Visible AndAlso Not NJA000G02.DefInstance.Visible))
+        Ui.Run(Sub() NJA000G03.DefInstance.btnKirikae.PerformClick())
+        Assert.True(Ui.Run(Function() NJA000G02.DefInstance.Visible AndAlso Not NJA000G03.DefInstance.Visible))
+        Assert.Empty(Ui.Shown)
+    End Sub
+End Class

@@ -58,6 +58,8 @@ Public Module Ui
                 For Each f As Form In New ArrayList(Application.OpenForms)
                     f.Dispose()
                 Next
+                Application.DoEvents()
+                Application.ExitThread()
             End Sub)
         uiThread.Join(10000)
     End Sub
@@ -120,3 +122,16 @@ Public Module Ui
     End Function
 
 End Module
+
+''' <summary>A test that runs the program in this process: started fresh before the test, ended after it.</summary>
+Public MustInherit Class ProgramTest
+    Implements IDisposable
+
+    Protected Sub New()
+        Ui.Start()
+    End Sub
+
+    Public Sub Dispose() Implements IDisposable.Dispose
+        Ui.Quit()
+    End Sub
+End Class
