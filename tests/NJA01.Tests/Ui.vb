@@ -13,6 +13,7 @@ Imports System.Threading
 Public Module Ui
     Private marshal As Control
     Private uiThread As Thread
+    Private answerer As Windows.Forms.Timer
     Private ReadOnly answers As New Queue(Of Object)
     ''' <summary>The texts of the message boxes shown, in order.</summary>
     Public ReadOnly Shown As New List(Of String)
@@ -37,12 +38,11 @@ Public Module Ui
         uiThread = New Thread(Sub()
                                   marshal = New Control()
                                   Dim h As IntPtr = marshal.Handle
-                                  Dim t As New Windows.Forms.Timer With {.Interval = 50}
-                                  AddHandler t.Tick, AddressOf AnswerDialog
-                                  t.Start()
+                                  answerer = New Windows.Forms.Timer With {.Interval = 50}
+                                  AddHandler answerer.Tick, AddressOf AnswerDialog
+                                  answerer.Start()
                                   ready.Set()
                                   NJA000G01.Main()
-                                  t.Dispose()
                               End Sub)
         uiThread.IsBackground = True
         uiThread.SetApartmentState(ApartmentState.STA)
@@ -53,15 +53,16 @@ Public Module Ui
 
     ''' <summary>Ends the run without the screens' closing questions (nothing is saved).</summary>
     Public Sub Quit()
-        If uiThread Is Nothing OrElse Not uiThread.IsAlive Then Return
+        If uiThread Is Nothing Then Return
         Run(Sub()
+                answerer.Stop()
                 For Each f As Form In New ArrayList(Application.OpenForms)
                     f.Dispose()
                 Next
                 Application.DoEvents()
                 Application.ExitThread()
             End Sub)
-        uiThread.Join(10000)
+        uiThread = Nothing
     End Sub
 
     ''' <summary>Queues the answers to the next dialogs: a DialogResult for a message box, a path for a file dialog.</summary>
