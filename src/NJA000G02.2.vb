@@ -280,6 +280,8 @@ Partial Public Class NJA000G02
             TabControl1.TabPages.Insert(0, "")
             TabControl1.TabPages(0).Controls.Add(obj)
             TabControl1.TabPages(0).Text = "作成中"
+            ' Under Mono the page inserted at the selected index 0 is shown only after the selection moves.
+            TabControl1.SelectedIndex = 1
             TabControl1.SelectedTab = TabControl1.TabPages(0)
             InitControl(TabControl1.TabPages(0))
             g_iCurrentTab = 0

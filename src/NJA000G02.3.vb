@@ -66,6 +66,8 @@ Partial Public Class NJA000G02
             ' Marks the copied values as the unchanged starting state of the new table.
             tdtCopy.AcceptChanges()
 
+            ' Under Mono the page inserted at the selected index 0 is shown only after the selection moves.
+            Me.TabControl1.SelectedIndex = 1
             Me.TabControl1.SelectedTab = Me.TabControl1.TabPages.Item(0)
 
             'テーブル名称セット

@@ -435,6 +435,8 @@ Public Class NJA000G03
             TabControl1.TabPages.Insert(0, "")
             TabControl1.TabPages(0).Controls.Add(newDoctTabD)
             TabControl1.TabPages(0).Text = "作成中"
+            ' Under Mono the page inserted at the selected index 0 is shown only after the selection moves.
+            TabControl1.SelectedIndex = 1
             TabControl1.SelectedTab = TabControl1.TabPages(0)
             InitControl(TabControl1.TabPages(0))
             g_iCurrentDoctTab = 0
@@ -579,6 +581,8 @@ Public Class NJA000G03
             LoadFromTabInit(iDataTable, newDoctTabD)
             ' データセットにデータテーブルを追加する。
             newDoctDt.AcceptChanges()
+            ' Under Mono the page inserted at the selected index 0 is shown only after the selection moves.
+            TabControl1.SelectedIndex = 1
             TabControl1.SelectedTab = TabControl1.TabPages(0)
             newDoctDt.TableName = "TableName" & Now.ToString("yyyyMMddHHmmssfff")
             ' Inserting the copy's key at 0 brings DtList back in step with the tab pages.

@@ -346,8 +346,8 @@ Partial Public Class Tab
             ' Int32 range.
             If IsNumeric(e.Value) = True AndAlso
                 e.Value.ToString.LastIndexOf("-") <= 0 Then
-                'カンマ書式設定
-                dgvKyuhu.Rows(e.RowIndex).Cells(e.ColumnIndex).Value = Format(CInt(e.Value), "#,##0")
+                'カンマ書式設定 (assigned only when it changes the text: under Mono each assignment repaints the cell)
+                If Format(CInt(e.Value), "#,##0") <> e.Value.ToString Then dgvKyuhu.Rows(e.RowIndex).Cells(e.ColumnIndex).Value = Format(CInt(e.Value), "#,##0")
             End If
         End If
     End Sub

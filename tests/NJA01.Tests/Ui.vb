@@ -12,8 +12,6 @@ Imports System.Threading
 ''' </summary>
 Public Module Ui
     Private marshal As Control
-    Private uiThread As Thread
-    Private answerer As Windows.Forms.Timer
     Private ReadOnly answers As New Queue(Of Object)
     ''' <summary>The texts of the message boxes shown, in order.</summary>
     Public ReadOnly Shown As New List(Of String)
@@ -34,35 +32,35 @@ Public Module Ui
         common.dsDoct = Nothing
         answers.Clear()
         Shown.Clear()
-        Dim ready As New ManualResetEvent(False)
-        uiThread = New Thread(Sub()
-                                  marshal = New Control()
-                                  Dim h As IntPtr = marshal.Handle
-                                  answerer = New Windows.Forms.Timer With {.Interval = 50}
-                                  AddHandler answerer.Tick, AddressOf AnswerDialog
-                                  answerer.Start()
-                                  ready.Set()
-                                  NJA000G01.Main()
-                              End Sub)
-        uiThread.IsBackground = True
-        uiThread.SetApartmentState(ApartmentState.STA)
-        uiThread.Start()
-        ready.WaitOne()
+        If marshal Is Nothing Then
+            Dim ready As New ManualResetEvent(False)
+            Dim uiThread As New Thread(Sub()
+                                           marshal = New Control()
+                                           Dim h As IntPtr = marshal.Handle
+                                           Dim answerer As New Windows.Forms.Timer With {.Interval = 50}
+                                           AddHandler answerer.Tick, AddressOf AnswerDialog
+                                           answerer.Start()
+                                           ready.Set()
+                                           Application.Run()
+                                       End Sub)
+            uiThread.IsBackground = True
+            uiThread.SetApartmentState(ApartmentState.STA)
+            uiThread.Start()
+            ready.WaitOne()
+        End If
+        marshal.BeginInvoke(New MethodInvoker(AddressOf NJA000G01.Main))
         Run(Sub() Application.DoEvents())
     End Sub
 
     ''' <summary>Ends the run without the screens' closing questions (nothing is saved).</summary>
     Public Sub Quit()
-        If uiThread Is Nothing Then Return
+        If marshal Is Nothing Then Return
         Run(Sub()
-                answerer.Stop()
                 For Each f As Form In New ArrayList(Application.OpenForms)
                     f.Dispose()
                 Next
                 Application.DoEvents()
-                Application.ExitThread()
             End Sub)
-        uiThread = Nothing
     End Sub
 
     ''' <summary>Queues the answers to the next dialogs: a DialogResult for a message box, a path for a file dialog.</summary>
