@@ -78,7 +78,6 @@ Partial Public Class NJA000G02
                     '画面情報読込み
                     TempdsYosiki = New Tdataset
                     wk_result = LoadFromBinaryFile(View_encFile, TempdsYosiki)
-                    common.dsYosiki = TempdsYosiki
 
                     intSelectTab = TempdsYosiki.SelectedTableIndex
 
@@ -87,6 +86,7 @@ Partial Public Class NJA000G02
                         MsgBox(String.Format("画面情報ファイルの読込みに失敗しました。[{0}]", View_encFile), MsgBoxStyle.Critical, "エラー")
                         Exit Sub
                     Else
+                        common.dsYosiki = TempdsYosiki
                         bCheckFlg = True
                         '前回情報読込
                         'タブページ数分削除
@@ -112,6 +112,8 @@ Partial Public Class NJA000G02
 
                             'コントロール再設定()
                             LoadFromTabInit(dsYosiki.DdataSet.Tables.Item(dsYosiki.DtList.Item(ii)), wk_Tabpage)
+                            ' Under Mono the grid's cell edit is already open here: it must show the loaded value, not write back its old text.
+                            wk_Tabpage.dgvKyuhu.RefreshEdit()
                             TabControl1.TabPages.Item(ii).Text = wk_Tabpage.txtHihokenNum.Text & Chr(13) & Chr(10) & wk_Tabpage.txtName.Text
 
                             ' The check runs on every reloaded page, not only the selected one,

@@ -357,9 +357,8 @@ Partial Public Class Tab
 
         '開いているタブの値を取得
         Dim index
-        ' DtList maps the current tab to its table in DdataSet, and each tab keeps all its fields
-        ' in row 0.
-        index = common.dsYosiki.DtList(common.g_iCurrentTab)
+        ' The table bound to this tab, which keeps all its fields in row 0.
+        index = CType(txtHutanNum.DataBindings("Text").DataSource, DataTable).TableName
         Dim index1 As Integer
         ' Field names carry the 1-based grid row, so grid row 0, column 2 is stored in "単位数1".
         index1 = e.RowIndex + 1
@@ -399,7 +398,7 @@ Partial Public Class Tab
         Dim csName As String
         Dim csValue As String
 
-        index = common.dsYosiki.DtList(common.g_iCurrentTab)
+        index = CType(txtHutanNum.DataBindings("Text").DataSource, DataTable).TableName
         ' Late-bound access to Name and Text compiles only with Option Strict off.
         csName = sender.name.ToString
         csValue = sender.Text.ToString

@@ -8,7 +8,7 @@ Partial Public Class Tab
 
 #Region "イベント処理関数"
     'タブグリッドロード処理
-    Private Sub Tab_Load(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Tab_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
 
 
         ' Columns are reached by index, so adding or reordering grid columns changes which ones

@@ -1,3 +1,5 @@
+Imports System.Reflection
+
 ''' <summary>Enters values as a user does: the field's text, then its binding written as when the field is left.</summary>
 Public Module Input
     Public Sub Type(ByVal field As Control, ByVal text As String)
@@ -6,6 +8,18 @@ Public Module Input
             b.WriteValue()
         Next
     End Sub
+
+    ''' <summary>Raises the control's event as Windows Forms does ("KeyPress", "Enter", "Leave", "LostFocus").</summary>
+    Public Sub Raise(ByVal field As Control, ByVal name As String, ByVal e As EventArgs)
+        GetType(Control).GetMethod("On" & name, BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(field, New Object() {e})
+    End Sub
+
+    ''' <summary>Presses a key in the field; True when the field lets it through.</summary>
+    Public Function Key(ByVal field As Control, ByVal c As Char) As Boolean
+        Dim e As New KeyPressEventArgs(c)
+        Raise(field, "KeyPress", e)
+        Return Not e.Handled
+    End Function
 
     ''' <summary>Edits one grid cell: the cell is entered, typed into and left.</summary>
     Public Sub Cell(ByVal grid As DataGridView, ByVal row As Integer, ByVal column As Integer, ByVal text As String)

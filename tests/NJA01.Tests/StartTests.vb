@@ -23,6 +23,22 @@ Public Class StartTests
             If Not program.HasExited Then program.Kill()
         End Try
     End Sub
+
+    <Fact>
+    Public Sub Close_OfNJA000G02_SavesAndRemembersScreen1()
+        Dim home As String = Path.Combine(Path.GetTempPath(), "nja01-" & Guid.NewGuid().ToString("N"))
+        Directory.CreateDirectory(home)
+        Dim program As Process = Desktop.Launch(home)
+        Try
+            Desktop.CloseWindow(Desktop.WaitWindow("様式第二／様式第二の二　介護給付費明細書"))
+            Desktop.PressEnter("確認")
+            Assert.True(program.WaitForExit(30000))
+            Assert.True(File.Exists(Path.Combine(home, "share", "NJA01", "YosikiData", "YosikiData.dat")))
+            Assert.Equal("1", XDocument.Load(Path.Combine(home, "NJA01.xml")).Root.Value)
+        Finally
+            If Not program.HasExited Then program.Kill()
+        End Try
+    End Sub
 End Class
 
 Public Class SwitchTests

@@ -105,4 +105,135 @@ Public Class YosikiTests
         Assert.Equal("1240/11160/1240", Ui.Run(Function() t.txtKyuhuUnit.Text & "/" & t.txtSekyu.Text & "/" & t.txtHutan.Text).Replace(",", ""))
         Assert.Empty(Ui.Shown)
     End Sub
+
+    <Fact>
+    Public Sub Checks_MarkTheFaultyFieldMagentaWithItsTooltip()
+        Dim t As Tab = Ui.Run(Function() Yosiki())
+        Ui.Run(Sub()
+                   YosikiPerson("0000000001", "介護一郎")
+                   Type(t.txtJigyoNum, "")
+               End Sub)
+        Assert.Equal(-1, Ui.Run(Function() Form.Check_Common(0)))
+        Assert.Equal("txtJigyoNum", Ui.Run(Function() Faults(t)))
+        Assert.Equal(common.MsgI004, Ui.Run(Function() t.TabToolTip.GetToolTip(t.txtJigyoNum)))
+        Assert.Equal("1", Ui.Run(Function() t.TabCkeck.Text))
+
+        Ui.Run(Sub()
+                   Type(t.txtJigyoNum, "1312345678")
+                   Type(t.txtHihokenNum, "12345")
+               End Sub)
+        Assert.Equal(-1, Ui.Run(Function() Form.Check_Common(0)))
+        Assert.Equal("txtHihokenNum", Ui.Run(Function() Faults(t)))
+        Assert.Equal(String.Format(common.MsgI010, 10), Ui.Run(Function() t.TabToolTip.GetToolTip(t.txtHihokenNum)))
+
+        Ui.Run(Sub()
+                   Type(t.txtHihokenNum, "0000000001")
+                   Type(t.txtYear, common.RequestNengetu.Substring(0, 4))
+                   Type(t.txtMonth, CInt(common.RequestNengetu.Substring(4)).ToString)
+               End Sub)
+        Assert.Equal(-1, Ui.Run(Function() Form.Check_Common(0)))
+        Assert.Equal("txtYear,txtMonth", Ui.Run(Function() Faults(t)))
+        Assert.Equal(common.MsgI008, Ui.Run(Function() t.TabToolTip.GetToolTip(t.txtMonth)))
+
+        Ui.Run(Sub()
+                   Type(t.txtYear, Now.AddMonths(-1).Year.ToString)
+                   Type(t.txtMonth, Now.AddMonths(-1).Month.ToString)
+               End Sub)
+        Assert.Equal(0, Ui.Run(Function() Form.Check_Common(0)))
+        Assert.Equal("0", Ui.Run(Function() t.TabCkeck.Text))
+    End Sub
+
+    Private Function ClaimFile() As String
+        Return Path.Combine(Ui.Home, "out", common.DATA_713)
+    End Function
+
+    <Fact>
+    Public Sub Out_WritesTheClaimFileKeepsACopyAndStartsAgain()
+        TwoPeople()
+        Ui.Answer(ClaimFile(), DialogResult.OK)
+        Ui.Run(Sub() Form.btnOut.PerformClick())
+        Assert.Equal(common.MsgI003, Ui.Shown.Last())
+        Dim lines As String() = File.ReadAllLines(ClaimFile(), Text.Encoding.GetEncoding(932))
+        Assert.Contains(lines, Function(l) l.Contains("0000000001"))
+        Assert.Contains(lines, Function(l) l.Contains("0000000002"))
+        Assert.True(File.Exists(Path.Combine(Ui.Home, "data", "YosikiSeikyu", "YosikiData.dat")))
+        Assert.Equal("作成中", Captions())
+    End Sub
+
+    <Fact>
+    Public Sub Read_ShowsThePeopleOfTheLastClaim()
+        TwoPeople()
+        Ui.Answer(ClaimFile(), DialogResult.OK)
+        Ui.Run(Sub() Form.btnOut.PerformClick())
+        Ui.Answer(DialogResult.Yes, DialogResult.OK)
+        Ui.Run(Sub() Form.btnRead.PerformClick())
+        Assert.Equal(common.MsgI002, Ui.Shown.Last())
+        Assert.Equal("0000000002/介護二郎|0000000001/介護一郎", Captions())
+        Assert.Equal("福祉用具貸与", Ui.Run(Function() Yosiki().dgvKyuhu.Rows(0).Cells(0).Value.ToString))
+        Assert.Equal("福祉用具貸与", Ui.Run(Function() common.dsYosiki.DdataSet.Tables(common.dsYosiki.DtList(0)).Rows(0)("サービス内容1").ToString))
+    End Sub
+
+    <Fact>
+    Public Sub Read_OfAnUnreadableClaimCopy_KeepsTheEntries()
+        Ui.Run(Sub() YosikiPerson("0000000001", "介護一郎"))
+        File.WriteAllText(Path.Combine(Ui.Home, "data", "YosikiSeikyu", "YosikiData.dat"), "x")
+        Ui.Answer(DialogResult.Yes, DialogResult.OK)
+        Ui.Run(Sub() Form.btnRead.PerformClick())
+        Assert.Equal(String.Format(common.MsgE001, common.DataSavePath & "YosikiSeikyu\YosikiData.dat"), Ui.Shown.Last())
+        Ui.Run(Sub() Cell(Yosiki().dgvKyuhu, 1, 0, "福祉用具貸与"))
+        Assert.Equal("0000000001/福祉用具貸与", Ui.Run(Function() common.dsYosiki.DdataSet.Tables(0).Rows(0)("被保険者番号").ToString & "/" & common.dsYosiki.DdataSet.Tables(0).Rows(0)("サービス内容2").ToString))
+    End Sub
+
+    <Fact>
+    Public Sub GridEdit_LandsInTheTableOfItsOwnTab()
+        TwoPeople()
+        Dim left As Tab = Ui.Run(Function() Yosiki())
+        Ui.Run(Sub() Cell(left.dgvKyuhu, 0, 3, ""))
+        Ui.Answer(DialogResult.No)
+        Ui.Run(Sub() Form.TabControl1.SelectedIndex = 1)
+        Assert.Equal(common.MsgC002, Ui.Shown.Single())
+        Ui.Run(Sub()
+                   left.dgvKyuhu.EndEdit()
+                   Cell(left.dgvKyuhu, 1, 0, "福祉用具貸与")
+                   left.cboServicePlan.SelectedIndex = 1
+                   Raise(left.cboServicePlan, "LostFocus", EventArgs.Empty)
+               End Sub)
+        Dim person As Func(Of Integer, String) = Function(i) Ui.Run(Function() String.Join("/", From c In {"回数1", "サービス内容2", "作成区分"} Select v = common.dsYosiki.DdataSet.Tables(common.dsYosiki.DtList(i)).Rows(0)(c).ToString))
+        Assert.Equal("/福祉用具貸与/1.居宅介護支援事業者作成", person(0))
+        Assert.Equal("4//", person(1))
+    End Sub
+
+    <Fact>
+    Public Sub InputRules_FilterKeysFormatNumbersAndKeepGridAndComboValues()
+        Dim t As Tab = Ui.Run(Function() Yosiki())
+        Ui.Run(Sub()
+                   Assert.True(Key(t.txtHihokenNum, "A"c))
+                   Assert.False(Key(t.txtHihokenNum, "-"c))
+                   Assert.False(Key(t.txtBirthYear, "a"c))
+                   Assert.True(Key(t.txtBirthYear, ChrW(&H7F)))
+                   Assert.True(Key(t.txtSekyu, "-"c))
+
+                   t.txtSekyu.Text = "1234567"
+                   Raise(t.txtSekyu, "Leave", EventArgs.Empty)
+                   Assert.Equal("1,234,567", t.txtSekyu.Text)
+                   Raise(t.txtSekyu, "Enter", EventArgs.Empty)
+                   Assert.Equal("1234567", t.txtSekyu.Text)
+                   t.txtUnitApiece.Text = "1072"
+                   Raise(t.txtUnitApiece, "Leave", EventArgs.Empty)
+                   Assert.Equal("10.72", t.txtUnitApiece.Text)
+
+                   t.dgvKyuhu.CurrentCell = t.dgvKyuhu.Rows(0).Cells(3)
+                   t.dgvKyuhu.BeginEdit(True)
+                   Assert.False(Key(t.dgvKyuhu.EditingControl, "-"c))
+                   Assert.True(Key(t.dgvKyuhu.EditingControl, "5"c))
+                   t.dgvKyuhu.EndEdit()
+                   Cell(t.dgvKyuhu, 0, 2, "1234")
+                   Assert.Equal("1234", common.dsYosiki.DdataSet.Tables(0).Rows(0)("単位数1").ToString)
+                   Assert.Equal(DataGridViewContentAlignment.MiddleLeft, t.dgvKyuhu.Columns(0).DefaultCellStyle.Alignment)
+
+                   t.cboChusiRiyu.SelectedIndex = 3
+                   Raise(t.cboChusiRiyu, "LostFocus", EventArgs.Empty)
+                   Assert.Equal("4．死亡", common.dsYosiki.DdataSet.Tables(0).Rows(0)("中止理由").ToString)
+               End Sub)
+    End Sub
 End Class
