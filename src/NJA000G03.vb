@@ -2177,7 +2177,7 @@ Public Class NJA000G03
                 strdata = newDt.Rows(0)("生年月日(年)").ToString
                 str_rowscount = strdata
                 If str_rowscount.Length > 0 Then
-                    If intrusizu <> 4 Then
+                    If str_rowscount.Length <> 4 Then
                         ' The birth year is shifted by whichever era flag is True: 明治 +1867, 大正
                         ' +1911, 昭和 +1925. For example, 昭和 50 becomes 1975 and 大正 5 becomes 1916.
                         If String.Equals(newDt.Rows(0)("生年月日(元号)(明治)").ToString, "True") Then

@@ -65,6 +65,36 @@ Public Module Input
         Cell(t.dgvKyuhu, 0, 7, "A")
     End Sub
 
+    ''' <summary>The TabD control on the selected page of NJA000G03.</summary>
+    Public Function Doct() As TabD
+        Return CType(NJA000G03.DefInstance.TabControl1.SelectedTab.Controls(0), TabD)
+    End Function
+
+    ''' <summary>Fills the selected NJA000G03 tab with a claim that passes the checks, totalled by 集計.</summary>
+    Public Sub DoctPerson(ByVal number As String, ByVal name As String)
+        Dim t As TabD = Doct()
+        Type(t.txtHokenNum, "131011")
+        Type(t.txtHihokenNum, number)
+        Type(t.txtName, name)
+        Type(t.txtBirthYear, "1940")
+        Type(t.txtBirthMonth, "1")
+        Type(t.txtBirthDay, "1")
+        t.rbtGender1.Checked = True
+        Type(t.txtJigyoNum, "1312345678")
+        For Each d As String In {"Request", "Create", "Send"}
+            Type(common.FindControl(t, "txt" & d & "Year"), "2026")
+            Type(common.FindControl(t, "txt" & d & "Month"), "11")
+            Type(common.FindControl(t, "txt" & d & "Day"), "2")
+        Next
+        t.rbtAtHome.Checked = True
+        t.rbtCreate.Checked = True
+        Type(t.txtKingaku, "5000")
+        Type(t.txtSindanPoints, "100")
+        Type(t.txtXrayPoints, "50")
+        Type(t.txtTax, "650")
+        NJA000G03.DefInstance.btnCount.PerformClick()
+    End Sub
+
     ''' <summary>The names and tooltips of the fields a check turned magenta.</summary>
     Public Function Faults(ByVal t As Control) As String
         Dim found As New List(Of String)
