@@ -57,7 +57,7 @@ Public Module Input
         Type(t.txtJigyoNum, "1312345678")
         Type(t.txtServiceCode, "17")
         Type(t.txtServiceDays, "1")
-        Cell(t.dgvKyuhu, 0, 0, "福祉用具貸与")
+        Cell(t.dgvKyuhu, 0, 0, "福祉用具貸与" & Right(number, 1))
         Cell(t.dgvKyuhu, 0, 1, "171001")
         Cell(t.dgvKyuhu, 0, 2, "250")
         Cell(t.dgvKyuhu, 0, 3, "4")

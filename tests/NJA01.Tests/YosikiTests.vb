@@ -45,6 +45,9 @@ Public Class YosikiTests
         Assert.Equal("0000000002/介護二郎|0000000001/介護一郎", Captions())
         Assert.Equal("介護二郎", Ui.Run(Function() Yosiki().txtName.Text))
         Assert.Equal("250", Ui.Run(Function() Yosiki().dgvKyuhu.Rows(0).Cells(2).Value.ToString))
+        For tab As Integer = 0 To 1
+            Assert.Equal("福祉用具貸与" & (2 - tab), Ui.Run(Function() common.dsYosiki.DdataSet.Tables(common.dsYosiki.DtList(tab)).Rows(0)("サービス内容1").ToString))
+        Next
     End Sub
 
     <Fact>
@@ -77,7 +80,10 @@ Public Class YosikiTests
         Assert.Equal("作成中|0000000001/介護一郎", Captions())
         Assert.True(Ui.Run(Function() Form.TabControl1.TabPages(0).Visible))
         Assert.Equal("1312345678/", Ui.Run(Function() Yosiki().txtJigyoNum.Text & "/" & Yosiki().txtHihokenNum.Text))
-        Assert.Equal(2, Ui.Run(Function() common.dsYosiki.DtList.Count))
+        Ui.Run(Sub() Form.TabControl1.SelectedIndex = 1)
+        For tab As Integer = 0 To 1
+            Assert.Equal("福祉用具貸与1", Ui.Run(Function() common.dsYosiki.DdataSet.Tables(common.dsYosiki.DtList(tab)).Rows(0)("サービス内容1").ToString))
+        Next
     End Sub
 
     <Fact>
@@ -169,8 +175,8 @@ Public Class YosikiTests
         Ui.Run(Sub() Form.btnRead.PerformClick())
         Assert.Equal(common.MsgI002, Ui.Shown.Last())
         Assert.Equal("0000000002/介護二郎|0000000001/介護一郎", Captions())
-        Assert.Equal("福祉用具貸与", Ui.Run(Function() Yosiki().dgvKyuhu.Rows(0).Cells(0).Value.ToString))
-        Assert.Equal("福祉用具貸与", Ui.Run(Function() common.dsYosiki.DdataSet.Tables(common.dsYosiki.DtList(0)).Rows(0)("サービス内容1").ToString))
+        Assert.Equal("福祉用具貸与2", Ui.Run(Function() Yosiki().dgvKyuhu.Rows(0).Cells(0).Value.ToString))
+        Assert.Equal("福祉用具貸与2", Ui.Run(Function() common.dsYosiki.DdataSet.Tables(common.dsYosiki.DtList(0)).Rows(0)("サービス内容1").ToString))
     End Sub
 
     <Fact>
