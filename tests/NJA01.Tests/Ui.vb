@@ -1,14 +1,13 @@
 Imports System.Collections.Generic
 Imports System.IO
 Imports System.Reflection
-Imports System.Runtime.InteropServices
 Imports System.Threading
 
 <Assembly: CollectionBehavior(DisableTestParallelization:=True)>
 
 ''' <summary>
-''' Runs the program inside the test process as NJA000G01.Main starts it, on a UI thread of its own, in
-''' a fresh folder, and answers its modal dialogs (MsgBox, SaveFileDialog) from a queue.
+''' Runs the program inside the test process as NJA000G01.Main starts it (on one UI thread, each start in
+''' a fresh folder), and answers its modal dialogs (MsgBox, SaveFileDialog) from a queue.
 ''' </summary>
 Public Module Ui
     Private marshal As Control
