@@ -15,7 +15,7 @@ Public Class DoctTests
     End Property
 
     Private Function Captions() As String
-        Return Ui.Run(Function() String.Join("|", From p As TabPage In Form.TabControl1.TabPages Select p.Text.Replace(vbCr, "").Replace(vbLf, "/")))
+        Return Ui.Run(Function() Input.Captions(Form.TabControl1))
     End Function
 
     Private Function Row(ByVal tab As Integer, ByVal column As String) As String

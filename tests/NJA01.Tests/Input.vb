@@ -95,6 +95,11 @@ Public Module Input
         NJA000G03.DefInstance.btnCount.PerformClick()
     End Sub
 
+    ''' <summary>The tabs' captions, "number/name" each, joined by "|".</summary>
+    Public Function Captions(ByVal tabs As TabControl) As String
+        Return String.Join("|", From p As TabPage In tabs.TabPages Select p.Text.Replace(vbCr, "").Replace(vbLf, "/"))
+    End Function
+
     ''' <summary>The names and tooltips of the fields a check turned magenta.</summary>
     Public Function Faults(ByVal t As Control) As String
         Dim found As New List(Of String)

@@ -3,8 +3,7 @@ Imports System.IO
 Public Class StartTests
     <Fact>
     Public Sub Start_MakesTheFoldersAndOpensTheScreenThatNJA01xmlNames_CloseRemembersIt()
-        Dim home As String = Path.Combine(Path.GetTempPath(), "nja01-" & Guid.NewGuid().ToString("N"))
-        Directory.CreateDirectory(home)
+        Dim home As String = Ui.NewHome()
         File.WriteAllText(Path.Combine(home, "NJA01.xml"), "<StartWindow>2</StartWindow>")
         Dim program As Process = Desktop.Launch(home)
         Try
@@ -26,8 +25,7 @@ Public Class StartTests
 
     <Fact>
     Public Sub Close_OfNJA000G02_SavesAndRemembersScreen1()
-        Dim home As String = Path.Combine(Path.GetTempPath(), "nja01-" & Guid.NewGuid().ToString("N"))
-        Directory.CreateDirectory(home)
+        Dim home As String = Ui.NewHome()
         Dim program As Process = Desktop.Launch(home)
         Try
             Desktop.CloseWindow(Desktop.WaitWindow("様式第二／様式第二の二　介護給付費明細書"))

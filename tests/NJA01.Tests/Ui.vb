@@ -20,10 +20,7 @@ Public Module Ui
     ''' <summary>Starts the program in a new folder, or again in the same one when keepHome is set.</summary>
     Public Sub Start(Optional ByVal keepHome As Boolean = False)
         Quit()
-        If Not keepHome Then
-            Home = Path.Combine(Path.GetTempPath(), "nja01-" & Guid.NewGuid().ToString("N"))
-            Directory.CreateDirectory(Home)
-        End If
+        If Not keepHome Then Home = NewHome()
         common.DataSavePath = Path.Combine(Home, "data") & "\"
         common.CSVFileSavePath = Path.Combine(Home, "out")
         common.InitialFile = Path.Combine(Home, "NJA01.xml")
@@ -61,6 +58,13 @@ Public Module Ui
                 Application.DoEvents()
             End Sub)
     End Sub
+
+    ''' <summary>A new empty folder for one run.</summary>
+    Public Function NewHome() As String
+        Dim folder As String = Path.Combine(Path.GetTempPath(), "nja01-" & Guid.NewGuid().ToString("N"))
+        Directory.CreateDirectory(folder)
+        Return folder
+    End Function
 
     ''' <summary>Queues the answers to the next dialogs: a DialogResult for a message box, a path for a file dialog.</summary>
     Public Sub Answer(ByVal ParamArray items As Object())

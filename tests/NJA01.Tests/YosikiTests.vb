@@ -11,7 +11,7 @@ Public Class YosikiTests
     End Property
 
     Private Function Captions() As String
-        Return Ui.Run(Function() String.Join("|", From p As TabPage In Form.TabControl1.TabPages Select p.Text.Replace(vbCr, "").Replace(vbLf, "/")))
+        Return Ui.Run(Function() Input.Captions(Form.TabControl1))
     End Function
 
     ''' <summary>Person A on a tab, then 新規被保険者作成 and person B on the new tab.</summary>
