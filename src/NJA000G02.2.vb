@@ -207,6 +207,8 @@ Partial Public Class NJA000G02
             obj.dgvKyuhu.Rows(i).Cells(6).Value = dtYosiki.Rows(0)("公費対象単位数" & i + 1).ToString
             obj.dgvKyuhu.Rows(i).Cells(7).Value = dtYosiki.Rows(0)("摘要" & i + 1).ToString
         Next
+        ' Under Mono a cell edit may already be open here: it must show the loaded value, not write back its old text.
+        obj.dgvKyuhu.RefreshEdit()
 
         obj.txtServiceCode.Text = dtYosiki.Rows(0)("①サービス種類コード").ToString
         obj.txtServiceName.Text = dtYosiki.Rows(0)("②名称").ToString

@@ -112,8 +112,6 @@ Partial Public Class NJA000G02
 
                             'コントロール再設定()
                             LoadFromTabInit(dsYosiki.DdataSet.Tables.Item(dsYosiki.DtList.Item(ii)), wk_Tabpage)
-                            ' Under Mono the grid's cell edit is already open here: it must show the loaded value, not write back its old text.
-                            wk_Tabpage.dgvKyuhu.RefreshEdit()
                             TabControl1.TabPages.Item(ii).Text = wk_Tabpage.txtHihokenNum.Text & Chr(13) & Chr(10) & wk_Tabpage.txtName.Text
 
                             ' The check runs on every reloaded page, not only the selected one,

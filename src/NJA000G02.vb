@@ -315,8 +315,6 @@ Partial Public Class NJA000G02
                             TabControl1.TabPages(0).Controls.Add(oYosiki)
                             TabDataBinding(dsYosiki.DdataSet.Tables.Item(dsYosiki.DtList.Item(Index)), oYosiki, 0)
                             LoadFromTabInit(dsYosiki.DdataSet.Tables.Item(dsYosiki.DtList.Item(Index)), oYosiki)
-                            ' Under Mono the grid's cell edit is already open here: it must show the loaded value, not write back its old text.
-                            oYosiki.dgvKyuhu.RefreshEdit()
                             ' Only the table that was selected when saved, and only when
                             ' AllInputCheck is True, is captioned 作成中 and skips Check_Common.
                             If Index = dsYosiki.SelectedTableIndex Then
