@@ -304,6 +304,9 @@ Partial Public Class NJA000G02
                         Dim No As Integer
                         Dim Index As Integer
                         Dim oYosiki As Tab
+                        ' Kept before the pages go in: under Mono the first page inserted raises
+                        ' SelectedIndexChanged, which sets SelectedTableIndex to 0.
+                        Dim Selected As Integer = dsYosiki.SelectedTableIndex
                         ' Tabs are inserted at position 0 from the last table back to the first,
                         ' so tab i ends up matching DtList(i). With 3 tables: table 2, then 1
                         ' ahead of it, then 0, giving [0,1,2]. The selection by SelectedTableIndex
@@ -317,7 +320,7 @@ Partial Public Class NJA000G02
                             LoadFromTabInit(dsYosiki.DdataSet.Tables.Item(dsYosiki.DtList.Item(Index)), oYosiki)
                             ' Only the table that was selected when saved, and only when
                             ' AllInputCheck is True, is captioned 作成中 and skips Check_Common.
-                            If Index = dsYosiki.SelectedTableIndex Then
+                            If Index = Selected Then
                                 If AllInputCheck(dsYosiki.DdataSet.Tables.Item(dsYosiki.DtList.Item(Index))) Then
                                     TabControl1.TabPages(0).Text = "作成中"
                                     Continue For
@@ -332,10 +335,13 @@ Partial Public Class NJA000G02
                         ' bCheckFlg is True only while the selected tab and g_iCurrentTab are
                         ' being set.
                         bCheckFlg = True
-                        TabControl1.SelectedTab = TabControl1.TabPages(dsYosiki.SelectedTableIndex)
+                        ' Under Mono the first page inserted stays shown, now at the end, and the selection
+                        ' stays at 0; selecting the end first lets the selection below show its page.
+                        TabControl1.SelectedIndex = TabControl1.TabCount - 1
+                        TabControl1.SelectedTab = TabControl1.TabPages(Selected)
                         'クリア後のフォーカス
                         btnKirikae.Focus()
-                        g_iCurrentTab = dsYosiki.SelectedTableIndex
+                        g_iCurrentTab = Selected
                         bCheckFlg = False
                         Me.ScrollControlIntoView(btnNew)
 

@@ -68,6 +68,9 @@ Public Class NJA000G03
     Private Sub FrmDoct_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Me.Load
         Dim iTabCount As Integer
         Dim intRet As Integer, intLoop As Integer
+        ' The saved selection, kept before the pages go in: under Mono the first page inserted
+        ' raises SelectedIndexChanged, which sets SelectedTableIndex to 0.
+        Dim intSelectTab As Integer
         Dim strFilePath As String
         ' 画面サイズ設定
         Me.Size = New System.Drawing.Size(931, 900)
@@ -112,6 +115,7 @@ Public Class NJA000G03
                         Environment.Exit(0)
                     End If
                 ElseIf dsDoct.DtList.Count > 0 Then
+                    intSelectTab = dsDoct.SelectedTableIndex
                     For intLoop = 0 To dsDoct.DdataSet.Tables.Count - 1
                         ' Tables are walked from last to first, and each tab is inserted at index
                         ' 0, so the final tab order equals DtList order. With three tables the
@@ -128,7 +132,7 @@ Public Class NJA000G03
                         ' Only the tab that was selected when the state was saved may skip
                         ' checking. If AllInputCheck returns True for its table, the tab keeps the
                         ' caption "作成中", gets no Check_Common run and is not painted as an error.
-                        If iTabCount = dsDoct.SelectedTableIndex Then
+                        If iTabCount = intSelectTab Then
                             ''入力内容の全部が削除される場合
                             If (AllInputCheck(dsDoct.DdataSet.Tables.Item(dsDoct.DtList(iTabCount)))) Then
                                 TabControl1.TabPages(0).Text = "作成中"
@@ -146,11 +150,15 @@ Public Class NJA000G03
                     ' changes tabs in code sets it to True first and back to False afterwards.
                     bCheckFlg = True
                     ' 選択中だったタブを設定する
-                    TabControl1.SelectedTab = TabControl1.TabPages(dsDoct.SelectedTableIndex)
+                    ' Under Mono the first page inserted stays shown, now at the end, and the
+                    ' selection stays at 0; selecting the end first lets the selection below show
+                    ' its page.
+                    TabControl1.SelectedIndex = TabControl1.TabCount - 1
+                    TabControl1.SelectedTab = TabControl1.TabPages(intSelectTab)
 
                     btnKirikae.Focus()
                     Me.ScrollControlIntoView(btnNew)
-                    g_iCurrentDoctTab = dsDoct.SelectedTableIndex
+                    g_iCurrentDoctTab = intSelectTab
                     bCheckFlg = False
                     Exit Sub
                 End If

@@ -40,14 +40,18 @@ Public Class DoctTests
     End Sub
 
     <Fact>
-    Public Sub SwitchTab_SavesAndCaptions_RestartRestores()
+    Public Sub SwitchTab_SavesAndCaptions_RestartShowsTheSelectedPage()
         TwoPeople()
+        Ui.Run(Sub() Form.btnNew.PerformClick())
+        Ui.Run(Sub() DoctPerson("0000000003", "医師三郎"))
         Ui.Run(Sub() Form.TabControl1.SelectedIndex = 1)
-        Assert.Equal("0000000002/医師二郎|0000000001/医師一郎", Captions())
+        Assert.Equal("0000000003/医師三郎|0000000002/医師二郎|0000000001/医師一郎", Captions())
+        Ui.Run(Sub() common.SaveToBinaryFile(common.dsDoct, Path.Combine(Ui.Home, "data", "DoctData", "DoctData.dat")))
         Ui.Start(keepHome:=True)
         Ui.Run(Sub() NJA000G02.DefInstance.btnKirikae.PerformClick())
-        Assert.Equal("0000000002/医師二郎|0000000001/医師一郎", Captions())
-        Assert.Equal("医師二郎", Ui.Run(Function() Doct().txtName.Text))
+        Assert.Equal("0000000003/医師三郎|0000000002/医師二郎|0000000001/医師一郎", Captions())
+        Assert.Equal("False/True/False", Ui.Run(Function() String.Join("/", From p As TabPage In Form.TabControl1.TabPages Select p.Visible)))
+        Assert.Equal("0000000002/医師二郎", Ui.Run(Function() Doct().txtHihokenNum.Text & "/" & Doct().txtName.Text))
     End Sub
 
     <Fact>
@@ -136,14 +140,17 @@ Public Class DoctTests
     End Sub
 
     <Fact>
-    Public Sub Read_ShowsThePeopleOfTheLastClaim()
+    Public Sub Read_ShowsThePeopleOfTheLastClaim_OnTheTabSelectedThen()
         TwoPeople()
+        Ui.Run(Sub() Form.TabControl1.SelectedIndex = 1)
         Ui.Answer(ClaimFile(), DialogResult.OK)
         Ui.Run(Sub() Form.btnOut.PerformClick())
         Ui.Answer(DialogResult.Yes, DialogResult.OK)
         Ui.Run(Sub() Form.btnRead.PerformClick())
         Assert.Equal(common.MsgI002, Ui.Shown.Last())
         Assert.Equal("0000000002/医師二郎|0000000001/医師一郎", Captions())
+        Assert.True(Ui.Run(Function() Form.TabControl1.TabPages(1).Visible AndAlso Not Form.TabControl1.TabPages(0).Visible))
+        Assert.Equal("0000000001", Ui.Run(Function() Doct().txtHihokenNum.Text))
     End Sub
 
     <Fact>

@@ -37,16 +37,20 @@ Public Class YosikiTests
     End Sub
 
     <Fact>
-    Public Sub SwitchTab_ChecksSavesAndCaptions_RestartRestores()
+    Public Sub SwitchTab_ChecksSavesAndCaptions_RestartShowsTheSelectedPage()
         TwoPeople()
+        Ui.Run(Sub() Form.btnNew.PerformClick())
+        Ui.Run(Sub() YosikiPerson("0000000003", "介護三郎"))
         Ui.Run(Sub() Form.TabControl1.SelectedIndex = 1)
-        Assert.Equal("0000000002/介護二郎|0000000001/介護一郎", Captions())
+        Assert.Equal("0000000003/介護三郎|0000000002/介護二郎|0000000001/介護一郎", Captions())
+        Ui.Run(Sub() common.SaveToBinaryFile(common.dsYosiki, Path.Combine(Ui.Home, "data", "YosikiData", "YosikiData.dat")))
         Ui.Start(keepHome:=True)
-        Assert.Equal("0000000002/介護二郎|0000000001/介護一郎", Captions())
-        Assert.Equal("介護二郎", Ui.Run(Function() Yosiki().txtName.Text))
+        Assert.Equal("0000000003/介護三郎|0000000002/介護二郎|0000000001/介護一郎", Captions())
+        Assert.Equal("False/True/False", Ui.Run(Function() String.Join("/", From p As TabPage In Form.TabControl1.TabPages Select p.Visible)))
+        Assert.Equal("0000000002/介護二郎", Ui.Run(Function() Yosiki().txtHihokenNum.Text & "/" & Yosiki().txtName.Text))
         Assert.Equal("250", Ui.Run(Function() Yosiki().dgvKyuhu.Rows(0).Cells(2).Value.ToString))
-        For tab As Integer = 0 To 1
-            Assert.Equal("福祉用具貸与" & (2 - tab), Ui.Run(Function() common.dsYosiki.DdataSet.Tables(common.dsYosiki.DtList(tab)).Rows(0)("サービス内容1").ToString))
+        For tab As Integer = 0 To 2
+            Assert.Equal("福祉用具貸与" & (3 - tab), Ui.Run(Function() common.dsYosiki.DdataSet.Tables(common.dsYosiki.DtList(tab)).Rows(0)("サービス内容1").ToString))
         Next
     End Sub
 
@@ -167,15 +171,17 @@ Public Class YosikiTests
     End Sub
 
     <Fact>
-    Public Sub Read_ShowsThePeopleOfTheLastClaim()
+    Public Sub Read_ShowsThePeopleOfTheLastClaim_OnTheTabSelectedThen()
         TwoPeople()
+        Ui.Run(Sub() Form.TabControl1.SelectedIndex = 1)
         Ui.Answer(ClaimFile(), DialogResult.OK)
         Ui.Run(Sub() Form.btnOut.PerformClick())
         Ui.Answer(DialogResult.Yes, DialogResult.OK)
         Ui.Run(Sub() Form.btnRead.PerformClick())
         Assert.Equal(common.MsgI002, Ui.Shown.Last())
         Assert.Equal("0000000002/介護二郎|0000000001/介護一郎", Captions())
-        Assert.Equal("福祉用具貸与2", Ui.Run(Function() Yosiki().dgvKyuhu.Rows(0).Cells(0).Value.ToString))
+        Assert.True(Ui.Run(Function() Form.TabControl1.TabPages(1).Visible AndAlso Not Form.TabControl1.TabPages(0).Visible))
+        Assert.Equal("福祉用具貸与1", Ui.Run(Function() Yosiki().dgvKyuhu.Rows(0).Cells(0).Value.ToString))
         Assert.Equal("福祉用具貸与2", Ui.Run(Function() common.dsYosiki.DdataSet.Tables(common.dsYosiki.DtList(0)).Rows(0)("サービス内容1").ToString))
     End Sub
 
