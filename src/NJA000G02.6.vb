@@ -1051,13 +1051,13 @@ Partial Public Class NJA000G02
             StringLine9.Append(lngRecCountGB.ToString)
 
             'ファイルポインタオープン
-            Writer = New System.IO.StreamWriter(FilePath, False, System.Text.Encoding.Default)
+            Writer = New System.IO.StreamWriter(FilePath, False, System.Text.Encoding.GetEncoding("Shift_JIS"))
             'バッファ書き込み
             Writer.WriteLine(OutStrCtl)
             ' The writer was opened with append False, so an existing file is overwritten.
-            ' Encoding.Default is the machine's ANSI code page, so the bytes written depend on the
-            ' system locale. The order is fixed: control record, then headers and receipts, then
-            ' the closing count record.
+            ' Shift_JIS, with no byte order mark, is the encoding whose bytes LenB measures. The
+            ' order is fixed: control record, then headers and receipts, then the closing count
+            ' record.
             Writer.WriteLine(OutStrDtl2)
             Writer.WriteLine(StringLine9)
             Writer.Flush()

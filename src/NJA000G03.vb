@@ -1710,8 +1710,8 @@ Public Class NJA000G03
             lngDataCnt = dsDoct.DdataSet.Tables.Count + 1
             CSVContolReCord(lngDataCnt, "71C", strJigyosyoNum, buf)
 
-            ' The file is written in the system's default ANSI code page, not UTF-8.
-            Dim reportData As StreamWriter = New StreamWriter(fileName, False, System.Text.Encoding.Default)
+            ' The file is written in Shift_JIS, with no byte order mark, the encoding whose bytes LenB measures.
+            Dim reportData As StreamWriter = New StreamWriter(fileName, False, System.Text.Encoding.GetEncoding("Shift_JIS"))
             reportData.WriteLine(buf)
             '''事業所レコードを作成する
             buf.Clear()

@@ -123,6 +123,7 @@ Public Class DoctTests
         Ui.Answer(ClaimFile(), DialogResult.OK)
         Ui.Run(Sub() Form.btnOut.PerformClick())
         Assert.Equal(common.MsgI003, Ui.Shown.Last())
+        Assert.Equal(CByte(&H31), File.ReadAllBytes(ClaimFile())(0))
         Dim lines As String() = File.ReadAllLines(ClaimFile(), Text.Encoding.GetEncoding(932))
         Assert.Contains(lines, Function(l) l.Contains("0000000001"))
         Assert.Contains(lines, Function(l) l.Contains("0000000002"))

@@ -160,9 +160,12 @@ Public Class YosikiTests
     <Fact>
     Public Sub Out_WritesTheClaimFileKeepsACopyAndStartsAgain()
         TwoPeople()
+        Ui.Run(Sub() Cell(Yosiki().dgvKyuhu, 0, 7, "福祉"))
         Ui.Answer(ClaimFile(), DialogResult.OK)
         Ui.Run(Sub() Form.btnOut.PerformClick())
         Assert.Equal(common.MsgI003, Ui.Shown.Last())
+        Assert.Equal(CByte(&H31), File.ReadAllBytes(ClaimFile())(0))
+        Assert.Contains("""福祉""", Text.Encoding.GetEncoding(932).GetString(File.ReadAllBytes(ClaimFile())))
         Dim lines As String() = File.ReadAllLines(ClaimFile(), Text.Encoding.GetEncoding(932))
         Assert.Contains(lines, Function(l) l.Contains("0000000001"))
         Assert.Contains(lines, Function(l) l.Contains("0000000002"))
