@@ -34,7 +34,7 @@ Public Class DoctTests
         Assert.Equal("作成中", Captions())
         TwoPeople()
         Assert.Equal("作成中|0000000001/医師一郎", Captions())
-        Assert.True(Ui.Run(Function() Form.TabControl1.TabPages(0).Visible AndAlso Not Form.TabControl1.TabPages(1).Visible))
+        Assert.Equal("True/False", Ui.Run(Function() PagesShown(Form.TabControl1)))
         Assert.True(File.Exists(Path.Combine(Ui.Home, "data", "DoctData", "DoctData.dat")))
         Assert.Empty(Ui.Shown)
     End Sub
@@ -50,7 +50,7 @@ Public Class DoctTests
         Ui.Start(keepHome:=True)
         Ui.Run(Sub() NJA000G02.DefInstance.btnKirikae.PerformClick())
         Assert.Equal("0000000003/医師三郎|0000000002/医師二郎|0000000001/医師一郎", Captions())
-        Assert.Equal("False/True/False", Ui.Run(Function() String.Join("/", From p As TabPage In Form.TabControl1.TabPages Select p.Visible)))
+        Assert.Equal("False/True/False", Ui.Run(Function() PagesShown(Form.TabControl1)))
         Assert.Equal("0000000002/医師二郎", Ui.Run(Function() Doct().txtHihokenNum.Text & "/" & Doct().txtName.Text))
     End Sub
 
@@ -150,7 +150,7 @@ Public Class DoctTests
         Ui.Run(Sub() Form.btnRead.PerformClick())
         Assert.Equal(common.MsgI002, Ui.Shown.Last())
         Assert.Equal("0000000002/医師二郎|0000000001/医師一郎", Captions())
-        Assert.True(Ui.Run(Function() Form.TabControl1.TabPages(1).Visible AndAlso Not Form.TabControl1.TabPages(0).Visible))
+        Assert.Equal("False/True", Ui.Run(Function() PagesShown(Form.TabControl1)))
         Assert.Equal("0000000001", Ui.Run(Function() Doct().txtHihokenNum.Text))
     End Sub
 

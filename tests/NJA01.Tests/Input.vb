@@ -100,6 +100,11 @@ Public Module Input
         Return String.Join("|", From p As TabPage In tabs.TabPages Select p.Text.Replace(vbCr, "").Replace(vbLf, "/"))
     End Function
 
+    ''' <summary>Which pages are visible, "True" or "False" each, joined by "/".</summary>
+    Public Function PagesShown(ByVal tabs As TabControl) As String
+        Return String.Join("/", From p As TabPage In tabs.TabPages Select p.Visible)
+    End Function
+
     ''' <summary>The names and tooltips of the fields a check turned magenta.</summary>
     Public Function Faults(ByVal t As Control) As String
         Dim found As New List(Of String)

@@ -31,7 +31,7 @@ Public Class YosikiTests
     Public Sub New_SavesAndPutsABlankTabInFront()
         TwoPeople()
         Assert.Equal("作成中|0000000001/介護一郎", Captions())
-        Assert.True(Ui.Run(Function() Form.TabControl1.TabPages(0).Visible AndAlso Not Form.TabControl1.TabPages(1).Visible))
+        Assert.Equal("True/False", Ui.Run(Function() PagesShown(Form.TabControl1)))
         Assert.True(File.Exists(Path.Combine(Ui.Home, "data", "YosikiData", "YosikiData.dat")))
         Assert.Empty(Ui.Shown)
     End Sub
@@ -46,7 +46,7 @@ Public Class YosikiTests
         Ui.Run(Sub() common.SaveToBinaryFile(common.dsYosiki, Path.Combine(Ui.Home, "data", "YosikiData", "YosikiData.dat")))
         Ui.Start(keepHome:=True)
         Assert.Equal("0000000003/介護三郎|0000000002/介護二郎|0000000001/介護一郎", Captions())
-        Assert.Equal("False/True/False", Ui.Run(Function() String.Join("/", From p As TabPage In Form.TabControl1.TabPages Select p.Visible)))
+        Assert.Equal("False/True/False", Ui.Run(Function() PagesShown(Form.TabControl1)))
         Assert.Equal("0000000002/介護二郎", Ui.Run(Function() Yosiki().txtHihokenNum.Text & "/" & Yosiki().txtName.Text))
         Assert.Equal("250", Ui.Run(Function() Yosiki().dgvKyuhu.Rows(0).Cells(2).Value.ToString))
         For tab As Integer = 0 To 2
@@ -183,7 +183,7 @@ Public Class YosikiTests
         Ui.Run(Sub() Form.btnRead.PerformClick())
         Assert.Equal(common.MsgI002, Ui.Shown.Last())
         Assert.Equal("0000000002/介護二郎|0000000001/介護一郎", Captions())
-        Assert.True(Ui.Run(Function() Form.TabControl1.TabPages(1).Visible AndAlso Not Form.TabControl1.TabPages(0).Visible))
+        Assert.Equal("False/True", Ui.Run(Function() PagesShown(Form.TabControl1)))
         Assert.Equal("福祉用具貸与1", Ui.Run(Function() Yosiki().dgvKyuhu.Rows(0).Cells(0).Value.ToString))
         Assert.Equal("福祉用具貸与2", Ui.Run(Function() common.dsYosiki.DdataSet.Tables(common.dsYosiki.DtList(0)).Rows(0)("サービス内容1").ToString))
     End Sub
