@@ -151,6 +151,13 @@ Public Class YosikiTests
                End Sub)
         Assert.Equal(0, Ui.Run(Function() Form.Check_Common(0)))
         Assert.Equal("0", Ui.Run(Function() t.TabCkeck.Text))
+
+        Ui.Run(Sub() Cell(t.dgvKyuhu, 0, 7, "あいう"))
+        Assert.Equal(-1, Ui.Run(Function() Form.Check_Common(0)))
+        Assert.Equal("dgvKyuhu(0,7)", Ui.Run(Function() Faults(t)))
+        Assert.Equal("半角以外の文字が入力されています。", Ui.Run(Function() t.dgvKyuhu.Rows(0).Cells(7).ToolTipText))
+        Ui.Run(Sub() Cell(t.dgvKyuhu, 0, 7, "ｱｲｳ"))
+        Assert.Equal(0, Ui.Run(Function() Form.Check_Common(0)))
     End Sub
 
     Private Function ClaimFile() As String
@@ -241,6 +248,11 @@ Public Class YosikiTests
                    t.dgvKyuhu.BeginEdit(True)
                    Assert.False(Key(t.dgvKyuhu.EditingControl, "-"c))
                    Assert.True(Key(t.dgvKyuhu.EditingControl, "5"c))
+                   t.dgvKyuhu.EndEdit()
+                   t.dgvKyuhu.CurrentCell = t.dgvKyuhu.Rows(0).Cells(7)
+                   t.dgvKyuhu.BeginEdit(True)
+                   Assert.False(Key(t.dgvKyuhu.EditingControl, "あ"c))
+                   Assert.True(Key(t.dgvKyuhu.EditingControl, "ｱ"c))
                    t.dgvKyuhu.EndEdit()
                    Cell(t.dgvKyuhu, 0, 2, "1234")
                    Assert.Equal("1234", common.dsYosiki.DdataSet.Tables(0).Rows(0)("単位数1").ToString)
