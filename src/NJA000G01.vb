@@ -24,12 +24,6 @@ Public Class NJA000G01
     Public Shared Sub Main()
         Dim strStartWindow As String = "1"
 
-        '二重起動チェック
-        If Process.GetProcessesByName(Process.GetCurrentProcess.ProcessName).Length > 1 Then
-            MsgBox(MsgI013, MsgBoxStyle.Exclamation, ProcName)
-            Exit Sub
-        End If
-
         'フォルダ作成
         For Each strFolder As String In New String() {DataSavePath & "YosikiData", DataSavePath & "YosikiSeikyu", _
                                                       DataSavePath & "DoctData", DataSavePath & "DoctSeikyu", CSVFileSavePath}
@@ -40,6 +34,16 @@ Public Class NJA000G01
                 Exit Sub
             End Try
         Next
+
+        '二重起動チェック
+        Dim lockFile As New IO.FileStream(DataSavePath & "NJA01.lock", IO.FileMode.OpenOrCreate, IO.FileAccess.ReadWrite, IO.FileShare.ReadWrite)
+        Try
+            lockFile.Lock(0, 1)
+        Catch ex As IO.IOException
+            lockFile.Close()
+            MsgBox(MsgI013, MsgBoxStyle.Exclamation, ProcName)
+            Exit Sub
+        End Try
 
         RequestNengetu = GetSeikyuYm()
         g_FilePath = CSVFileSavePath
@@ -58,6 +62,7 @@ Public Class NJA000G01
         Else
             Application.Run(NJA000G02.DefInstance)
         End If
+        lockFile.Close()
     End Sub
 
     ''' <summary>

@@ -37,6 +37,28 @@ Public Class StartTests
             If Not program.HasExited Then program.Kill()
         End Try
     End Sub
+
+    <Fact>
+    Public Sub Start_WhileRunning_TheSecondIsRefusedAndTheFirstGoesOn()
+        Dim home As String = Ui.NewHome()
+        Dim first As Process = Desktop.Launch(home)
+        Dim second As Process = Nothing
+        Try
+            Dim screen As IntPtr = Desktop.WaitWindow("様式第二／様式第二の二　介護給付費明細書")
+            second = Desktop.Launch(home)
+            Desktop.PressEnter(common.ProcName)
+            Assert.True(second.WaitForExit(30000))
+            Assert.False(File.Exists(Path.Combine(home, "NJA01.xml")))
+
+            Desktop.CloseWindow(screen)
+            Desktop.PressEnter("確認")
+            Assert.True(first.WaitForExit(30000))
+        Finally
+            For Each program As Process In {first, second}
+                If program IsNot Nothing AndAlso Not program.HasExited Then program.Kill()
+            Next
+        End Try
+    End Sub
 End Class
 
 Public Class SwitchTests
