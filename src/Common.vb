@@ -1480,13 +1480,13 @@ Module common
                                                     New Type(0) {GetType(String)})
 
             'ファイル書き込み用のstream生成
-            Dim filewriter As New IO.FileStream(path, IO.FileMode.Create)
+            Using filewriter As New IO.FileStream(path, IO.FileMode.Create)
 
-            'serialize実行
-            obSerial.Serialize(filewriter, obj)
+                'serialize実行
+                obSerial.Serialize(filewriter, obj)
 
-            'stream ファイル閉じる
-            filewriter.Close()
+                'stream ファイル閉じる
+            End Using
 
         Catch ex As Exception
             Return True
@@ -1513,14 +1513,14 @@ Module common
                 'XML形式ファイルのシリアライズクラスのインスタンス化
                 Dim obSerial As New System.Xml.Serialization.XmlSerializer(GetType(Tdataset))
                 'ファイル読み込み用のstreamインスタンス生成
-                Dim fileStream As New IO.FileStream(FilePath, _
+                Using fileStream As New IO.FileStream(FilePath, _
                                                     IO.FileMode.Open)
 
-                'tdataseを生成データオブジェクトに入れる
-                tempTdataSet = DirectCast(obSerial.Deserialize(fileStream), Tdataset)
+                    'tdataseを生成データオブジェクトに入れる
+                    tempTdataSet = DirectCast(obSerial.Deserialize(fileStream), Tdataset)
 
-                'stream ファイル閉じる
-                fileStream.Close()
+                    'stream ファイル閉じる
+                End Using
 
             Else
                 'ファイルが存在しない場合
@@ -1560,9 +1560,8 @@ Module common
                 System.IO.File.Move(fileFrom, fileTo)
             End If
 
-            ' The result of SaveToBinaryFile is not checked, so this method returns 0 once the
-            ' move has gone through.
-            SaveToBinaryFile(dsTemp, fileFrom)
+            ' A failed save is reported as -1, even after the move has gone through.
+            If SaveToBinaryFile(dsTemp, fileFrom) Then Return -1
 
             Return 0
 
@@ -2181,14 +2180,13 @@ Module common
             End If
 
             '出力
-            Dim objCSV As New System.IO.StreamWriter(FilePath, False, System.Text.Encoding.Unicode)
-            ' strOneLine already ends with a line break, so WriteLine adds one more empty line at
-            ' the end. Encoding.Unicode writes UTF-16 little-endian with a byte order mark, so
-            ' whatever reads this file has to expect UTF-16.
-            objCSV.WriteLine(strOneLine)
-            objCSV.Flush()
-
-            objCSV.Dispose()
+            Using objCSV As New System.IO.StreamWriter(FilePath, False, System.Text.Encoding.Unicode)
+                ' strOneLine already ends with a line break, so WriteLine adds one more empty line at
+                ' the end. Encoding.Unicode writes UTF-16 little-endian with a byte order mark, so
+                ' whatever reads this file has to expect UTF-16.
+                objCSV.WriteLine(strOneLine)
+                objCSV.Flush()
+            End Using
 
             Return 0
 
@@ -2515,12 +2513,12 @@ Module common
             End If
 
             '出力
-            Dim objCSV As New System.IO.StreamWriter(FilePath, False, System.Text.Encoding.Unicode)
-            ' Like the 71① file: UTF-16 with a byte order mark, and one extra empty line at the
-            ' end because the builder already ends with a line break.
-            objCSV.WriteLine(strOneLine)
-            objCSV.Flush()
-            objCSV.Dispose()
+            Using objCSV As New System.IO.StreamWriter(FilePath, False, System.Text.Encoding.Unicode)
+                ' Like the 71① file: UTF-16 with a byte order mark, and one extra empty line at the
+                ' end because the builder already ends with a line break.
+                objCSV.WriteLine(strOneLine)
+                objCSV.Flush()
+            End Using
 
             Return 0
 

@@ -53,6 +53,7 @@ Public Class CsComboBox
         Finally
             'リソースを解放する
             p.Dispose()
+            g.Dispose()
         End Try
     End Sub
 

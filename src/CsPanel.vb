@@ -55,6 +55,7 @@ Public Class CsPanel
         Finally
             'リソースを解放する
             p.Dispose()
+            g.Dispose()
         End Try
     End Sub
 

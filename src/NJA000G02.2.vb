@@ -291,7 +291,7 @@ Partial Public Class NJA000G02
 
             ScrollControlIntoView(btnNew)
         Catch ex As Exception
-            MsgBox(String.Format("新規被保険者作成に失敗しました。" & vbCrLf & "エラーコード：{0}　エラー内容：{1}", CInt(ex.Message.GetTypeCode()).ToString(), ex.Message), MsgBoxStyle.Critical, "エラー")
+            MsgBox(String.Format("新規被保険者作成に失敗しました。" & vbCrLf & "エラーコード：{0}　エラー内容：{1}", Err.Number.ToString(), ex.Message), MsgBoxStyle.Critical, "エラー")
 
         End Try
 
@@ -390,7 +390,7 @@ Partial Public Class NJA000G02
             ScrollControlIntoView(btnNew)
             TabControl1.Refresh()
         Catch ex As Exception
-            MsgBox(String.Format("被保険者削除に失敗しました。" & vbCrLf & "エラーコード：{0}　エラー内容：{1}", CInt(ex.Message.GetTypeCode()).ToString(), ex.Message), MsgBoxStyle.Critical, "エラー")
+            MsgBox(String.Format("被保険者削除に失敗しました。" & vbCrLf & "エラーコード：{0}　エラー内容：{1}", Err.Number.ToString(), ex.Message), MsgBoxStyle.Critical, "エラー")
 
 
         End Try

@@ -84,7 +84,7 @@ Partial Public Class NJA000G02
             g_iCurrentTab = 0
 
         Catch ex As Exception
-            MsgBox(String.Format("被保険者コピーに失敗しました。" & vbCrLf & "エラーコード：{0}　エラー内容：{1}", ex.Message.GetTypeCode.ToString, ex.Message), MsgBoxStyle.Critical, "エラー")
+            MsgBox(String.Format("被保険者コピーに失敗しました。" & vbCrLf & "エラーコード：{0}　エラー内容：{1}", Err.Number.ToString(), ex.Message), MsgBoxStyle.Critical, "エラー")
         End Try
     End Sub
 

@@ -40,31 +40,31 @@ Partial Public Class NJA000G02
             'txtHokenNum 被保険者番号①②
             Me.checkMaxByteTable.Columns.Add("txtHokenNum", Type.GetType("System.String"))
             Me.checkMaxByteTable.Rows(0)("txtHokenNum") = "0"
-            Me.checkMaxByteTable.Rows(1)("txtJukyuNum") = "0"
+            Me.checkMaxByteTable.Rows(1)("txtHokenNum") = "0"
             Me.YosikiHashByteList.Add("txtHokenNum", "6")
 
             'txtHihokenNum 被保険者番号
             Me.checkMaxByteTable.Columns.Add("txtHihokenNum", Type.GetType("System.String"))
             Me.checkMaxByteTable.Rows(0)("txtHihokenNum") = "0"
-            Me.checkMaxByteTable.Rows(1)("txtJukyuNum") = "0"
+            Me.checkMaxByteTable.Rows(1)("txtHihokenNum") = "0"
             Me.YosikiHashByteList.Add("txtHihokenNum", "10")
 
             'txtNameKana
             Me.checkMaxByteTable.Columns.Add("txtNameKana", Type.GetType("System.String"))
             Me.checkMaxByteTable.Rows(0)("txtNameKana") = "0"
-            Me.checkMaxByteTable.Rows(1)("txtJukyuNum") = "0"
+            Me.checkMaxByteTable.Rows(1)("txtNameKana") = "0"
             Me.YosikiHashByteList.Add("txtNameKana", "20")
 
             'txtName
             Me.checkMaxByteTable.Columns.Add("txtName", Type.GetType("System.String"))
             Me.checkMaxByteTable.Rows(0)("txtName") = "0"
-            Me.checkMaxByteTable.Rows(1)("txtJukyuNum") = "0"
+            Me.checkMaxByteTable.Rows(1)("txtName") = "0"
             Me.YosikiHashByteList.Add("txtName", "20")
 
             'txtJigyoNum 事業所番号
             Me.checkMaxByteTable.Columns.Add("txtJigyoNum", Type.GetType("System.String"))
             Me.checkMaxByteTable.Rows(0)("txtJigyoNum") = "0"
-            Me.checkMaxByteTable.Rows(1)("txtJukyuNum") = "0"
+            Me.checkMaxByteTable.Rows(1)("txtJigyoNum") = "0"
             Me.YosikiHashByteList.Add("txtJigyoNum", "10")
 
             'txtJigyoName 事業所名
@@ -647,7 +647,9 @@ Partial Public Class NJA000G02
         If dlgResult = DialogResult.OK Then
             'ファイル名を取得する
             sCsvFileName = saveDialog.FileName
+            saveDialog.Dispose()
         Else
+            saveDialog.Dispose()
             Me.TabControl1.Refresh()
             Exit Sub
         End If

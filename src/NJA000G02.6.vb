@@ -1052,17 +1052,20 @@ Partial Public Class NJA000G02
 
             'ファイルポインタオープン
             Writer = New System.IO.StreamWriter(FilePath, False, System.Text.Encoding.GetEncoding("Shift_JIS"))
-            'バッファ書き込み
-            Writer.WriteLine(OutStrCtl)
-            ' The writer was opened with append False, so an existing file is overwritten.
-            ' Shift_JIS, with no byte order mark, is the encoding whose bytes LenB measures. The
-            ' order is fixed: control record, then headers and receipts, then the closing count
-            ' record.
-            Writer.WriteLine(OutStrDtl2)
-            Writer.WriteLine(StringLine9)
-            Writer.Flush()
-            'ファイルポインタクローズ
-            Writer.Dispose()
+            Try
+                'バッファ書き込み
+                Writer.WriteLine(OutStrCtl)
+                ' The writer was opened with append False, so an existing file is overwritten.
+                ' Shift_JIS, with no byte order mark, is the encoding whose bytes LenB measures. The
+                ' order is fixed: control record, then headers and receipts, then the closing count
+                ' record.
+                Writer.WriteLine(OutStrDtl2)
+                Writer.WriteLine(StringLine9)
+                Writer.Flush()
+            Finally
+                'ファイルポインタクローズ
+                Writer.Dispose()
+            End Try
             Return 0
 
         Catch ex As Exception

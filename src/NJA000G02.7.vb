@@ -37,7 +37,7 @@ Partial Public Class NJA000G02
             TabControl1.Refresh()
 
         Catch ex As Exception
-            MsgBox(String.Format("帳票印刷に失敗しました。" & vbCrLf & "エラーコード：{0}　エラー内容：{1}", CInt(ex.Message.GetTypeCode()).ToString(), ex.Message), MsgBoxStyle.Critical, "エラー")
+            MsgBox(String.Format("帳票印刷に失敗しました。" & vbCrLf & "エラーコード：{0}　エラー内容：{1}", Err.Number.ToString(), ex.Message), MsgBoxStyle.Critical, "エラー")
 
         End Try
 
@@ -145,7 +145,7 @@ Partial Public Class NJA000G02
 
 
         Catch ex As Exception
-            MsgBox(String.Format("前回請求情報表示に失敗しました。" & vbCrLf & "エラーコード：{0}　エラー内容：{1}", CInt(ex.Message.GetTypeCode()).ToString(), ex.Message), MsgBoxStyle.Critical, "エラー")
+            MsgBox(String.Format("前回請求情報表示に失敗しました。" & vbCrLf & "エラーコード：{0}　エラー内容：{1}", Err.Number.ToString(), ex.Message), MsgBoxStyle.Critical, "エラー")
         End Try
     End Sub
 
@@ -298,6 +298,7 @@ Partial Public Class NJA000G02
             If objTmpChildControl.Text = "1" Then                           'エラーフラグが1の場合（必須チェックNGの場合）
                 Tb = New SolidBrush(Color.Magenta)                          'タブ背景部分をピンク色にする（タブページの文字背景色）
                 Tg.FillRectangle(Tb, e.Bounds)                              '背景色を描画
+                Tb.Dispose()
 
                 Tb = New SolidBrush(Color.Black)                            'タブ文字を黒色に設定
                 Tg.DrawString(ST, Fo, Tb, e.Bounds, sf)                     '文字色再設定（背景色に隠れてしまうので再度処理）
@@ -305,11 +306,15 @@ Partial Public Class NJA000G02
             Else                                                            'エラーフラグが0の場合（必須チェックOKの場合）
                 Tb = New SolidBrush(Color.Transparent)
                 Tg.FillRectangle(Tb, e.Bounds)                              'タブ背景を透過
+                Tb.Dispose()
 
                 Tb = New SolidBrush(Color.Black)                            'タブ文字を黒色に設定
                 Tg.DrawString(ST, Fo, Tb, e.Bounds, sf)                     '文字色再設定（背景色に隠れてしまうので再度処理）
 
             End If
+            Tb.Dispose()
+            Fo.Dispose()
+            sf.Dispose()
 
 
         Catch ex As Exception

@@ -380,9 +380,8 @@ Partial Public Class NJA000G02
                 Me.ScrollControlIntoView(btnNew)
             End If
         Catch ex As Exception
-            ' The code shown is the TypeCode of the message string, so it is always 18
-            ' (TypeCode.String) whatever the exception.
-            MsgBox("エラーコード：" & CInt(ex.Message.GetTypeCode).ToString & "　エラー内容：" & ex.Message, vbCritical, "エラー")
+            ' The code shown is Err's number for the exception caught.
+            MsgBox("エラーコード：" & Err.Number.ToString() & "　エラー内容：" & ex.Message, vbCritical, "エラー")
             Environment.Exit(0)
         End Try
 

@@ -194,7 +194,7 @@ Public Class NJA000G03
             End If
         Catch ex As Exception
             ' Any failure while building the screen ends the process after the message.
-            MsgBox("エラーコード：" & CInt(ex.Message.GetTypeCode).ToString & "　エラー内容：" & ex.Message, MsgBoxStyle.Critical, "エラー")
+            MsgBox("エラーコード：" & Err.Number.ToString() & "　エラー内容：" & ex.Message, MsgBoxStyle.Critical, "エラー")
             Environment.Exit(0)
         End Try
     End Sub
@@ -452,7 +452,7 @@ Public Class NJA000G03
             Me.ScrollControlIntoView(btnNew)
 
         Catch ex As Exception
-            MsgBox(String.Format("新規被保険者作成に失敗しました。" & vbNewLine & "エラーコード：{0}　エラー内容：{1}", CInt(ex.Message.GetTypeCode).ToString, ex.Message), MsgBoxStyle.Critical, "エラー")
+            MsgBox(String.Format("新規被保険者作成に失敗しました。" & vbNewLine & "エラーコード：{0}　エラー内容：{1}", Err.Number.ToString(), ex.Message), MsgBoxStyle.Critical, "エラー")
         End Try
     End Sub
 
@@ -530,7 +530,7 @@ Public Class NJA000G03
             End If
 
         Catch ex As Exception
-            MsgBox(String.Format("被保険者削除に失敗しました。" & vbNewLine & "エラーコード：{0}　エラー内容：{1}", CInt(ex.Message.GetTypeCode).ToString, ex.Message), MsgBoxStyle.Critical, "エラー")
+            MsgBox(String.Format("被保険者削除に失敗しました。" & vbNewLine & "エラーコード：{0}　エラー内容：{1}", Err.Number.ToString(), ex.Message), MsgBoxStyle.Critical, "エラー")
         End Try
     End Sub
 
@@ -602,7 +602,7 @@ Public Class NJA000G03
             Me.ScrollControlIntoView(btnNew)
             g_iCurrentDoctTab = 0
         Catch ex As Exception
-            MsgBox(String.Format("被保険者コピーに失敗しました。" & vbNewLine & "エラーコード：{0}　エラー内容：{1}", CInt(ex.Message.GetTypeCode).ToString, ex.Message), MsgBoxStyle.Critical, "エラー")
+            MsgBox(String.Format("被保険者コピーに失敗しました。" & vbNewLine & "エラーコード：{0}　エラー内容：{1}", Err.Number.ToString(), ex.Message), MsgBoxStyle.Critical, "エラー")
         End Try
 
     End Sub
@@ -1643,6 +1643,7 @@ Public Class NJA000G03
         If intDRes = DialogResult.OK Then
             ' 選択されたファイル名を取得します。
             strFileName = objFBD.FileName
+            objFBD.Dispose()
             ' 請求情報ファイルを作成する
             iCheckResult = CsvFile_Output(strFileName, jigyosyoNumStr)
             ' If the CSV cannot be written, nothing is reset, so the export can be repeated.
@@ -1689,6 +1690,8 @@ Public Class NJA000G03
             btnKirikae.Focus()
             Me.ScrollControlIntoView(btnNew)
             MsgBox("請求情報作成が完了しました。", MsgBoxStyle.Information, "注意")
+        Else
+            objFBD.Dispose()
         End If
         TabControl1.Refresh()
     End Sub
@@ -1712,164 +1715,167 @@ Public Class NJA000G03
 
             ' The file is written in Shift_JIS, with no byte order mark, the encoding whose bytes LenB measures.
             Dim reportData As StreamWriter = New StreamWriter(fileName, False, System.Text.Encoding.GetEncoding("Shift_JIS"))
-            reportData.WriteLine(buf)
-            '''事業所レコードを作成する
-            buf.Clear()
-
-            ' Office record: record type 2, sequence 2, followed by the single 事業所番号 shared by all
-            ' tabs.
-            buf.Append("2").Append(",")
-            buf.Append("2").Append(",")
-            buf.Append("""").Append("71C1").Append("""").Append(",")
-            buf.Append("""").Append("1").Append("""").Append(",")
-            buf.Append("""").Append(strJigyosyoNum).Append("""")
-            reportData.WriteLine(buf)
-            ' レコードシーケンスに採番
-            line = 2
-            ' Data records follow DtList order, which is tab order, and are numbered from 3. With
-            ' two tables they get 3 and 4, and the end record is "3,5".
-            For lngLoop = 0 To dsDoct.DtList.Count - 1
-                HokenTable = dsDoct.DdataSet.Tables.Item(dsDoct.DtList(lngLoop))
-                ''年追加対応
-                Dim strGengou As String = ""   ''元号
-                Dim blnGengou As Boolean = False
-                Dim strYear As String
-                strYear = ""
-                ' Reading a missing column throws, so blnGengou becomes True only for tables that
-                ' still have the older era column.
-                Try
-                    strGengou = HokenTable.Rows(0)("生年月日(元号)(明治)").ToString
-                    blnGengou = True
-                Catch ex As Exception
-                End Try
-
-                buf.Clear()
-                buf.Append("2").Append(",")
-                line = line + 1   ' レコードシーケンス
-                buf.Append(line).Append(",")
-                buf.Append("""").Append("71C1").Append("""").Append(",") ' レコード識別番号
-                buf.Append("""").Append("2").Append("""").Append(",")     ' データレコード固有番号
-                buf.Append("""").Append(HokenTable.Rows(0)("保険者番号").ToString).Append("""").Append(",") ' 保険者番号
-                buf.Append("""").Append(HokenTable.Rows(0)("被保険者番号").ToString).Append("""").Append(",") ' 被保険者番号
-
-                ' 作成依頼日
-                If String.IsNullOrEmpty(HokenTable.Rows(0)("作成依頼日(年)").ToString) AndAlso String.IsNullOrEmpty(HokenTable.Rows(0)("作成依頼日(月)").ToString) _
-                    AndAlso String.IsNullOrEmpty(HokenTable.Rows(0)("作成依頼日(日)").ToString) Then
-                    buf.Append("""").Append("""").Append(",")
-                Else
-                    strYear = HokenTable.Rows(0)("作成依頼日(年)").ToString
-                    ' Only tables in the older layout get their years shifted by 1988 here when
-                    ' the year is not four characters long. For example, "30" becomes "2018", and
-                    ' four-digit years are used as they are.
-                    If blnGengou = True AndAlso strYear.Length > 0 AndAlso strYear.Length <> 4 Then
-                        strYear = CStr(CDbl(strYear) + 1988)
-                    End If
-                    strSeiYyyymmdd = String.Concat(strYear, "年", HokenTable.Rows(0)("作成依頼日(月)").ToString, "月", HokenTable.Rows(0)("作成依頼日(日)").ToString, "日")
-                    ' A date that SeirekiYYYYMMDD rejects is written as an empty quoted field
-                    ' instead of stopping the export. On 0, the string as it stands after the call
-                    ' is written.
-                    ret = SeirekiYYYYMMDD(strSeiYyyymmdd)
-                    If ret <> 0 Then
-                        buf.Append("""").Append("""").Append(",")
-                    Else
-                        buf.Append("""").Append(strSeiYyyymmdd).Append("""").Append(",")
-                    End If
-                End If
-                ' 意見書作成日
-                If String.IsNullOrEmpty(HokenTable.Rows(0)("意見書作成日(年)").ToString) AndAlso String.IsNullOrEmpty(HokenTable.Rows(0)("意見書作成日(月)").ToString) _
-                    AndAlso String.IsNullOrEmpty(HokenTable.Rows(0)("意見書作成日(日)").ToString) Then
-                    buf.Append("""").Append("""").Append(",")
-                Else
-                    strYear = HokenTable.Rows(0)("意見書作成日(年)").ToString
-                    If blnGengou = True AndAlso strYear.Length > 0 AndAlso strYear.Length <> 4 Then
-                        strYear = CStr(CDbl(strYear) + 1988)
-                    End If
-                    strSeiYyyymmdd = String.Concat(strYear, "年", HokenTable.Rows(0)("意見書作成日(月)").ToString, "月", HokenTable.Rows(0)("意見書作成日(日)").ToString, "日")
-                    ret = SeirekiYYYYMMDD(strSeiYyyymmdd)
-                    If ret <> 0 Then
-                        buf.Append("""").Append("""").Append(",")
-                    Else
-                        buf.Append("""").Append(strSeiYyyymmdd).Append("""").Append(",")
-                    End If
-                End If
-                ' 意見書送付日
-                If String.IsNullOrEmpty(HokenTable.Rows(0)("意見書送付日(年)").ToString) AndAlso String.IsNullOrEmpty(HokenTable.Rows(0)("意見書送付日(月)").ToString) _
-                    AndAlso String.IsNullOrEmpty(HokenTable.Rows(0)("意見書送付日(日)").ToString) Then
-                    buf.Append("""").Append("""").Append(",")
-                Else
-                    strYear = HokenTable.Rows(0)("意見書送付日(年)").ToString
-                    If blnGengou = True AndAlso strYear.Length > 0 AndAlso strYear.Length <> 4 Then
-                        strYear = CStr(CDbl(strYear) + 1988)
-                    End If
-                    strSeiYyyymmdd = String.Concat(strYear, "年", HokenTable.Rows(0)("意見書送付日(月)").ToString, "月", HokenTable.Rows(0)("意見書送付日(日)").ToString, "日")
-                    ret = SeirekiYYYYMMDD(strSeiYyyymmdd)
-                    If ret <> 0 Then
-                        buf.Append("""").Append("""").Append(",")
-                    Else
-                        buf.Append("""").Append(strSeiYyyymmdd).Append("""").Append(",")
-                    End If
-                End If
-
-                ' 意見書種別
-                If String.Equals(HokenTable.Rows(0)("意見書種別(在宅)").ToString, "True") Then
-                    ' 在宅 is written as 1 and 施設 as 2, and with neither set the field is empty. The
-                    ' same holds for 新規 and 継続 below.
-                    buf.Append("""").Append("1").Append("""").Append(",")
-                ElseIf String.Equals(HokenTable.Rows(0)("意見書種別(施設)").ToString, "True") Then
-                    buf.Append("""").Append("2").Append("""").Append(",")
-                Else
-                    buf.Append("""").Append("""").Append(",")
-                End If
-                ' 申請種別
-                If String.Equals(HokenTable.Rows(0)("申請種別(新規)").ToString, "True") Then
-                    buf.Append("""").Append("1").Append("""").Append(",")
-                ElseIf String.Equals(HokenTable.Rows(0)("申請種別(継続)").ToString, "True") Then
-                    buf.Append("""").Append("2").Append("""").Append(",")
-                Else
-                    buf.Append("""").Append("""").Append(",")
-                End If
-
-                ' 意見書料
-                strRepDoctoClosed = HokenTable.Rows(0)("意見書料").ToString
-                ' An amount that is empty or fails MeisaiHankakuSujiCheck is written as "0", so
-                ' these four fields always carry a number.
-                If Not String.IsNullOrEmpty(strRepDoctoClosed) AndAlso MeisaiHankakuSujiCheck(strRepDoctoClosed) Then
-                    buf.Append("""").Append(CInt(strRepDoctoClosed)).Append("""").Append(",")
-                Else
-                    buf.Append("""").Append("0").Append("""").Append(",")
-                End If
-
-                ' 診断・検査費用
-                strRepDoctoClosed = HokenTable.Rows(0)("診断・検査費用").ToString
-                If Not String.IsNullOrEmpty(strRepDoctoClosed) AndAlso MeisaiHankakuSujiCheck(strRepDoctoClosed) Then
-                    buf.Append("""").Append(CLng(strRepDoctoClosed)).Append("""").Append(",")
-                Else
-                    buf.Append("""").Append("0").Append("""").Append(",")
-                End If
-                ' 消費税
-                strRepDoctoClosed = HokenTable.Rows(0)("消費税").ToString
-                If Not String.IsNullOrEmpty(strRepDoctoClosed) AndAlso MeisaiHankakuSujiCheck(strRepDoctoClosed) Then
-                    buf.Append("""").Append(CInt(strRepDoctoClosed)).Append("""").Append(",")
-                Else
-                    buf.Append("""").Append("0").Append("""").Append(",")
-                End If
-                ' 請求額合計
-                strRepDoctoClosed = HokenTable.Rows(0)("請求額合計").ToString
-                If Not String.IsNullOrEmpty(strRepDoctoClosed) AndAlso MeisaiHankakuSujiCheck(strRepDoctoClosed) Then
-                    buf.Append("""").Append(CLng(strRepDoctoClosed)).Append("""")
-                Else
-                    buf.Append("""").Append("0").Append("""")
-                End If
+            Try
                 reportData.WriteLine(buf)
-            Next
-            ' エンドレコード
-            Dim strTrailValue As String = "3,"
-            ' The end record number is one past the last data record.
-            strTrailValue = strTrailValue & CInt(line + 1)
+                '''事業所レコードを作成する
+                buf.Clear()
 
-            reportData.WriteLine(strTrailValue)
-            reportData.Flush()
-            reportData.Dispose()
+                ' Office record: record type 2, sequence 2, followed by the single 事業所番号 shared by all
+                ' tabs.
+                buf.Append("2").Append(",")
+                buf.Append("2").Append(",")
+                buf.Append("""").Append("71C1").Append("""").Append(",")
+                buf.Append("""").Append("1").Append("""").Append(",")
+                buf.Append("""").Append(strJigyosyoNum).Append("""")
+                reportData.WriteLine(buf)
+                ' レコードシーケンスに採番
+                line = 2
+                ' Data records follow DtList order, which is tab order, and are numbered from 3. With
+                ' two tables they get 3 and 4, and the end record is "3,5".
+                For lngLoop = 0 To dsDoct.DtList.Count - 1
+                    HokenTable = dsDoct.DdataSet.Tables.Item(dsDoct.DtList(lngLoop))
+                    ''年追加対応
+                    Dim strGengou As String = ""   ''元号
+                    Dim blnGengou As Boolean = False
+                    Dim strYear As String
+                    strYear = ""
+                    ' Reading a missing column throws, so blnGengou becomes True only for tables that
+                    ' still have the older era column.
+                    Try
+                        strGengou = HokenTable.Rows(0)("生年月日(元号)(明治)").ToString
+                        blnGengou = True
+                    Catch ex As Exception
+                    End Try
+
+                    buf.Clear()
+                    buf.Append("2").Append(",")
+                    line = line + 1   ' レコードシーケンス
+                    buf.Append(line).Append(",")
+                    buf.Append("""").Append("71C1").Append("""").Append(",") ' レコード識別番号
+                    buf.Append("""").Append("2").Append("""").Append(",")     ' データレコード固有番号
+                    buf.Append("""").Append(HokenTable.Rows(0)("保険者番号").ToString).Append("""").Append(",") ' 保険者番号
+                    buf.Append("""").Append(HokenTable.Rows(0)("被保険者番号").ToString).Append("""").Append(",") ' 被保険者番号
+
+                    ' 作成依頼日
+                    If String.IsNullOrEmpty(HokenTable.Rows(0)("作成依頼日(年)").ToString) AndAlso String.IsNullOrEmpty(HokenTable.Rows(0)("作成依頼日(月)").ToString) _
+                        AndAlso String.IsNullOrEmpty(HokenTable.Rows(0)("作成依頼日(日)").ToString) Then
+                        buf.Append("""").Append("""").Append(",")
+                    Else
+                        strYear = HokenTable.Rows(0)("作成依頼日(年)").ToString
+                        ' Only tables in the older layout get their years shifted by 1988 here when
+                        ' the year is not four characters long. For example, "30" becomes "2018", and
+                        ' four-digit years are used as they are.
+                        If blnGengou = True AndAlso strYear.Length > 0 AndAlso strYear.Length <> 4 Then
+                            strYear = CStr(CDbl(strYear) + 1988)
+                        End If
+                        strSeiYyyymmdd = String.Concat(strYear, "年", HokenTable.Rows(0)("作成依頼日(月)").ToString, "月", HokenTable.Rows(0)("作成依頼日(日)").ToString, "日")
+                        ' A date that SeirekiYYYYMMDD rejects is written as an empty quoted field
+                        ' instead of stopping the export. On 0, the string as it stands after the call
+                        ' is written.
+                        ret = SeirekiYYYYMMDD(strSeiYyyymmdd)
+                        If ret <> 0 Then
+                            buf.Append("""").Append("""").Append(",")
+                        Else
+                            buf.Append("""").Append(strSeiYyyymmdd).Append("""").Append(",")
+                        End If
+                    End If
+                    ' 意見書作成日
+                    If String.IsNullOrEmpty(HokenTable.Rows(0)("意見書作成日(年)").ToString) AndAlso String.IsNullOrEmpty(HokenTable.Rows(0)("意見書作成日(月)").ToString) _
+                        AndAlso String.IsNullOrEmpty(HokenTable.Rows(0)("意見書作成日(日)").ToString) Then
+                        buf.Append("""").Append("""").Append(",")
+                    Else
+                        strYear = HokenTable.Rows(0)("意見書作成日(年)").ToString
+                        If blnGengou = True AndAlso strYear.Length > 0 AndAlso strYear.Length <> 4 Then
+                            strYear = CStr(CDbl(strYear) + 1988)
+                        End If
+                        strSeiYyyymmdd = String.Concat(strYear, "年", HokenTable.Rows(0)("意見書作成日(月)").ToString, "月", HokenTable.Rows(0)("意見書作成日(日)").ToString, "日")
+                        ret = SeirekiYYYYMMDD(strSeiYyyymmdd)
+                        If ret <> 0 Then
+                            buf.Append("""").Append("""").Append(",")
+                        Else
+                            buf.Append("""").Append(strSeiYyyymmdd).Append("""").Append(",")
+                        End If
+                    End If
+                    ' 意見書送付日
+                    If String.IsNullOrEmpty(HokenTable.Rows(0)("意見書送付日(年)").ToString) AndAlso String.IsNullOrEmpty(HokenTable.Rows(0)("意見書送付日(月)").ToString) _
+                        AndAlso String.IsNullOrEmpty(HokenTable.Rows(0)("意見書送付日(日)").ToString) Then
+                        buf.Append("""").Append("""").Append(",")
+                    Else
+                        strYear = HokenTable.Rows(0)("意見書送付日(年)").ToString
+                        If blnGengou = True AndAlso strYear.Length > 0 AndAlso strYear.Length <> 4 Then
+                            strYear = CStr(CDbl(strYear) + 1988)
+                        End If
+                        strSeiYyyymmdd = String.Concat(strYear, "年", HokenTable.Rows(0)("意見書送付日(月)").ToString, "月", HokenTable.Rows(0)("意見書送付日(日)").ToString, "日")
+                        ret = SeirekiYYYYMMDD(strSeiYyyymmdd)
+                        If ret <> 0 Then
+                            buf.Append("""").Append("""").Append(",")
+                        Else
+                            buf.Append("""").Append(strSeiYyyymmdd).Append("""").Append(",")
+                        End If
+                    End If
+
+                    ' 意見書種別
+                    If String.Equals(HokenTable.Rows(0)("意見書種別(在宅)").ToString, "True") Then
+                        ' 在宅 is written as 1 and 施設 as 2, and with neither set the field is empty. The
+                        ' same holds for 新規 and 継続 below.
+                        buf.Append("""").Append("1").Append("""").Append(",")
+                    ElseIf String.Equals(HokenTable.Rows(0)("意見書種別(施設)").ToString, "True") Then
+                        buf.Append("""").Append("2").Append("""").Append(",")
+                    Else
+                        buf.Append("""").Append("""").Append(",")
+                    End If
+                    ' 申請種別
+                    If String.Equals(HokenTable.Rows(0)("申請種別(新規)").ToString, "True") Then
+                        buf.Append("""").Append("1").Append("""").Append(",")
+                    ElseIf String.Equals(HokenTable.Rows(0)("申請種別(継続)").ToString, "True") Then
+                        buf.Append("""").Append("2").Append("""").Append(",")
+                    Else
+                        buf.Append("""").Append("""").Append(",")
+                    End If
+
+                    ' 意見書料
+                    strRepDoctoClosed = HokenTable.Rows(0)("意見書料").ToString
+                    ' An amount that is empty or fails MeisaiHankakuSujiCheck is written as "0", so
+                    ' these four fields always carry a number.
+                    If Not String.IsNullOrEmpty(strRepDoctoClosed) AndAlso MeisaiHankakuSujiCheck(strRepDoctoClosed) Then
+                        buf.Append("""").Append(CInt(strRepDoctoClosed)).Append("""").Append(",")
+                    Else
+                        buf.Append("""").Append("0").Append("""").Append(",")
+                    End If
+
+                    ' 診断・検査費用
+                    strRepDoctoClosed = HokenTable.Rows(0)("診断・検査費用").ToString
+                    If Not String.IsNullOrEmpty(strRepDoctoClosed) AndAlso MeisaiHankakuSujiCheck(strRepDoctoClosed) Then
+                        buf.Append("""").Append(CLng(strRepDoctoClosed)).Append("""").Append(",")
+                    Else
+                        buf.Append("""").Append("0").Append("""").Append(",")
+                    End If
+                    ' 消費税
+                    strRepDoctoClosed = HokenTable.Rows(0)("消費税").ToString
+                    If Not String.IsNullOrEmpty(strRepDoctoClosed) AndAlso MeisaiHankakuSujiCheck(strRepDoctoClosed) Then
+                        buf.Append("""").Append(CInt(strRepDoctoClosed)).Append("""").Append(",")
+                    Else
+                        buf.Append("""").Append("0").Append("""").Append(",")
+                    End If
+                    ' 請求額合計
+                    strRepDoctoClosed = HokenTable.Rows(0)("請求額合計").ToString
+                    If Not String.IsNullOrEmpty(strRepDoctoClosed) AndAlso MeisaiHankakuSujiCheck(strRepDoctoClosed) Then
+                        buf.Append("""").Append(CLng(strRepDoctoClosed)).Append("""")
+                    Else
+                        buf.Append("""").Append("0").Append("""")
+                    End If
+                    reportData.WriteLine(buf)
+                Next
+                ' エンドレコード
+                Dim strTrailValue As String = "3,"
+                ' The end record number is one past the last data record.
+                strTrailValue = strTrailValue & CInt(line + 1)
+
+                reportData.WriteLine(strTrailValue)
+                reportData.Flush()
+            Finally
+                reportData.Dispose()
+            End Try
             Return 0
         Catch ex As Exception
             Return -1
@@ -1943,7 +1949,7 @@ Public Class NJA000G03
             btnRead.Focus()
             MsgBox("前回請求情報の表示が完了しました。", MsgBoxStyle.Information, "注意")
         Catch ex As Exception
-            MsgBox(String.Format("前回請求情報表示に失敗しました。" & vbNewLine & "エラーコード：{0}　エラー内容：{1}", CInt(ex.Message.GetTypeCode).ToString, ex.Message), MsgBoxStyle.Critical, "エラー")
+            MsgBox(String.Format("前回請求情報表示に失敗しました。" & vbNewLine & "エラーコード：{0}　エラー内容：{1}", Err.Number.ToString(), ex.Message), MsgBoxStyle.Critical, "エラー")
         End Try
     End Sub
 
@@ -2033,14 +2039,19 @@ Public Class NJA000G03
             If chek.Text = "1" Then
                 brush = New SolidBrush(System.Drawing.Color.Magenta)
                 newg.FillRectangle(brush, e.Bounds)
+                brush.Dispose()
                 brush = New SolidBrush(Drawing.Color.Black)
                 newg.DrawString(tabname, newfont, brush, e.Bounds, newstringformat)
             Else
                 brush = New SolidBrush(System.Drawing.Color.Transparent)
                 newg.FillRectangle(brush, e.Bounds)
+                brush.Dispose()
                 brush = New SolidBrush(Drawing.Color.Black)
                 newg.DrawString(tabname, newfont, brush, e.Bounds, newstringformat)
             End If
+            brush.Dispose()
+            newfont.Dispose()
+            newstringformat.Dispose()
 
         Catch ex As Exception
         End Try
@@ -2140,7 +2151,7 @@ Public Class NJA000G03
 
             TabControl1.Refresh()
         Catch ex As Exception
-            MsgBox(String.Format("帳票印刷に失敗しました。" & vbNewLine & "エラーコード：{0}　エラー内容：{1}", CInt(ex.Message.GetTypeCode).ToString, ex.Message), MsgBoxStyle.Critical, "エラー")
+            MsgBox(String.Format("帳票印刷に失敗しました。" & vbNewLine & "エラーコード：{0}　エラー内容：{1}", Err.Number.ToString(), ex.Message), MsgBoxStyle.Critical, "エラー")
         End Try
 
     End Sub

@@ -234,7 +234,8 @@ Partial Public Class Tab
         ' Selecting the existing text lets the first keystroke replace the whole value.
         tb.SelectAll()
         ' CellsKeyPress decides by the current column index, so the one handler covers every
-        ' column.
+        ' column. The editing control is reused, so the handler is attached to it once.
+        RemoveHandler tb.KeyPress, AddressOf CellsKeyPress
         AddHandler tb.KeyPress, AddressOf CellsKeyPress
 
     End Sub

@@ -37,6 +37,16 @@ Public Class YosikiTests
     End Sub
 
     <Fact>
+    Public Sub New_WhenTheDataCannotBeWritten_SaysSoAndAddsNoTab()
+        Ui.Run(Sub() YosikiPerson("0000000001", "介護一郎"))
+        Directory.Delete(Path.Combine(Ui.Home, "data", "YosikiData"), True)
+        Ui.Answer(DialogResult.OK)
+        Ui.Run(Sub() Form.btnNew.PerformClick())
+        Assert.Equal(String.Format(common.MsgE002, Path.Combine(common.DataSavePath, "YosikiData\YosikiData.dat")), Ui.Shown.Single())
+        Assert.Equal(1, Ui.Run(Function() Form.TabControl1.TabCount))
+    End Sub
+
+    <Fact>
     Public Sub SwitchTab_ChecksSavesAndCaptions_RestartShowsTheSelectedPage()
         TwoPeople()
         Ui.Run(Sub() Form.btnNew.PerformClick())
@@ -196,7 +206,7 @@ Public Class YosikiTests
     End Sub
 
     <Fact>
-    Public Sub Read_OfAnUnreadableClaimCopy_KeepsTheEntries()
+    Public Sub Read_OfAnUnreadableClaimCopy_KeepsTheEntriesAndReleasesTheFile()
         Ui.Run(Sub() YosikiPerson("0000000001", "介護一郎"))
         File.WriteAllText(Path.Combine(Ui.Home, "data", "YosikiSeikyu", "YosikiData.dat"), "x")
         Ui.Answer(DialogResult.Yes, DialogResult.OK)
@@ -204,6 +214,8 @@ Public Class YosikiTests
         Assert.Equal(String.Format(common.MsgE001, common.DataSavePath & "YosikiSeikyu\YosikiData.dat"), Ui.Shown.Last())
         Ui.Run(Sub() Cell(Yosiki().dgvKyuhu, 1, 0, "福祉用具貸与"))
         Assert.Equal("0000000001/福祉用具貸与", Ui.Run(Function() common.dsYosiki.DdataSet.Tables(0).Rows(0)("被保険者番号").ToString & "/" & common.dsYosiki.DdataSet.Tables(0).Rows(0)("サービス内容2").ToString))
+        ' The program holds the unreadable file no longer: it can be opened for writing alone.
+        File.Open(Path.Combine(Ui.Home, "data", "YosikiSeikyu", "YosikiData.dat"), FileMode.Open, FileAccess.ReadWrite, FileShare.None).Close()
     End Sub
 
     <Fact>
