@@ -1,4 +1,0 @@
-Partial Class Tab
-    Inherits System.Windows.Forms.UserControl
-
-End Class

@@ -1,4 +1,0 @@
-Partial Class TabD
-    Inherits System.Windows.Forms.UserControl
-
-End Class
