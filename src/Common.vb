@@ -1048,7 +1048,7 @@ Module common
             ' the catch with -1, and the columns after it are not checked.
             For intNumKoumoku = 0 To ChekHisuTable.Columns.Count - 1
                 strKoumokuMei = ChekHisuTable.Columns.Item(intNumKoumoku).ToString
-                TempControl = FindControl(CType(TabControl.TabPages.Item(intSelectedTab), Control), strKoumokuMei)
+                TempControl = FindControl(TabControl.TabPages.Item(intSelectedTab), strKoumokuMei)
                 ' Trim makes input of spaces only count as missing. Flags are only ever set to "1"
                 ' and never cleared, so the caller has to start from a clean row 0.
                 If String.IsNullOrEmpty(Trim(TempControl.Text)) Then
@@ -1082,7 +1082,7 @@ Module common
                 ' Row 1 holds the field type. "1" means digits with commas allowed, "2" adds an
                 ' optional leading minus, and any other value means plain digits.
                 strKoumokuLei = ChekHankakuSujiTable.Rows(1).Item(strKoumokuMei).ToString           '項目性質を取得
-                TempControl = FindControl(CType(TabControl.TabPages.Item(iSelectedTab), Control), strKoumokuMei)       '項目名称
+                TempControl = FindControl(TabControl.TabPages.Item(iSelectedTab), strKoumokuMei)       '項目名称
                 strTempStr = TempControl.Text.ToString                                              '項目内容を取得
                 ' Empty fields are skipped here; whether they must be filled is decided by
                 ' HisuCheck.
@@ -1136,7 +1136,7 @@ Module common
         Try
             For intNumKoumoku = 0 To ChekHankakuEiSuTable.Columns.Count - 1
                 strKoumokuMei = ChekHankakuEiSuTable.Columns.Item(intNumKoumoku).ToString
-                TempControl = FindControl(CType(TabControl.TabPages.Item(iSelectedTab), Control), strKoumokuMei)
+                TempControl = FindControl(TabControl.TabPages.Item(iSelectedTab), strKoumokuMei)
                 strTempStr = TempControl.Text.ToString
                 If String.IsNullOrEmpty(strTempStr) Then
                     Continue For
@@ -1258,7 +1258,7 @@ Module common
             Dim koumokuMei As String
             For intNumKoumoku = 0 To TempDataTable.Columns.Count - 1
                 koumokuMei = TempDataTable.Columns.Item(intNumKoumoku).ToString
-                TempControl = FindControl(CType(TempTabControl.TabPages.Item(intSelectedTab), Control), koumokuMei)
+                TempControl = FindControl(TempTabControl.TabPages.Item(intSelectedTab), koumokuMei)
                 intLenB = LenB(TempControl.Text.ToString)
                 intMinByte = CInt(TempHashTable.Item(koumokuMei))
                 ' Flags a field that is not empty but shorter in bytes than its table value; with
@@ -1296,7 +1296,7 @@ Module common
                 strTempStr = maxByteTable.Rows(1).Item(strKoumokuMei).ToString
                 ' A name that is not on the selected tab gives Nothing, and reading Text then
                 ' throws. The catch returns False with only the flags set so far.
-                TempControl = FindControl(CType(tempTabControl.TabPages.Item(intSelectedTab), Control), strKoumokuMei)
+                TempControl = FindControl(tempTabControl.TabPages.Item(intSelectedTab), strKoumokuMei)
                 ' Row 1 holds a per-field type. For type "1", commas are ignored when measuring,
                 ' so "1,234" counts 4 bytes. For txtUnitApiece, dots are ignored, so "11.40"
                 ' counts 4.
@@ -1809,7 +1809,7 @@ Module common
                 For rowIndex = 0 To dsYosiki.DdataSet.Tables.Count - 1
                     'SourceData
                     rowCnt = dsYosiki.DdataSet.Tables.Count - 1 - rowIndex
-                    drSourceDS = CType(dsYosiki.DdataSet.Tables(rowCnt), DataTable)
+                    drSourceDS = dsYosiki.DdataSet.Tables(rowCnt)
                     strTemp = ""
                     blnRet = False
                     strTemp_2 = ""
@@ -2228,7 +2228,7 @@ Module common
                 'SourceData
                 For rowIndex = 0 To dsDoct.DdataSet.Tables.Count - 1
                     rowCnt = dsDoct.DdataSet.Tables.Count - 1 - rowIndex
-                    drSourceDS = CType(dsDoct.DdataSet.Tables(rowCnt), DataTable)
+                    drSourceDS = dsDoct.DdataSet.Tables(rowCnt)
 
                     Dim blnRet As Boolean
                     Dim strBirthday As String

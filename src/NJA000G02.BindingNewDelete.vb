@@ -17,7 +17,7 @@ Partial Public Class NJA000G02
             ' For a new tab, the current radio-button states are written into the row first. The
             ' Checked bindings then start from Boolean values rather than whatever the new row
             ' holds.
-            If Newflg = 1 Then
+            If Newflg = common.NewFlg Then
                 dtYosiki.Rows(0)("性別(男)") = obj.rbtGender1.Checked
                 dtYosiki.Rows(0)("性別(女)") = obj.rbtGender2.Checked
                 dtYosiki.Rows(0)("要介護(支援)状態区分(要介護1)") = obj.rbtKaigodo1.Checked
@@ -265,7 +265,7 @@ Partial Public Class NJA000G02
             ' once the new tab is current.
             bCheckFlg = True
             obj = New Tab
-            TabDataBinding(dtYosiki, obj, 1)
+            TabDataBinding(dtYosiki, obj, NewFlg)
             ' The row added for binding is marked unchanged, so it is not reported as a pending
             ' change.
             dtYosiki.AcceptChanges()

@@ -60,7 +60,7 @@ Partial Public Class NJA000G02
             YosikiDataTableCopy(CType(objDtbase, DataTable), tdtCopy)
 
             'アタッチ
-            TabDataBinding(tdtCopy, tabCopy, 0)
+            TabDataBinding(tdtCopy, tabCopy, NotNewFlg)
             LoadFromTabInit(tdtCopy, tabCopy)
 
             ' Marks the copied values as the unchanged starting state of the new table.

@@ -691,7 +691,7 @@ Partial Public Class NJA000G02
         Dim YosikiTable As DataTable
         YosikiTable = common.CreateYosikiDataTable()
         newTab = New Tab
-        Call TabDataBinding(YosikiTable, newTab, 1)
+        Call TabDataBinding(YosikiTable, newTab, NewFlg)
 
         ' After AcceptChanges the freshly bound rows count as unchanged, so only later edits show
         ' as changes.
@@ -708,7 +708,7 @@ Partial Public Class NJA000G02
         TabControl1.TabPages.Add(CInt(0))
 
         '【追加】追加したタブページにユーザーコントロールを貼り付ける
-        TabControl1.TabPages(0).Controls.Add(CType(newTab, Tab))
+        TabControl1.TabPages(0).Controls.Add(newTab)
 
         TabControl1.TabPages(0).Text = "作成中"
 

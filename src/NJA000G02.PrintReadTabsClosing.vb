@@ -104,7 +104,7 @@ Partial Public Class NJA000G02
                             wk_Tabpage = New Tab
 
                             'タブページに情報追加
-                            TabDataBinding(dsYosiki.DdataSet.Tables.Item(dsYosiki.DtList.Item(ii)), wk_Tabpage, 0)
+                            TabDataBinding(dsYosiki.DdataSet.Tables.Item(dsYosiki.DtList.Item(ii)), wk_Tabpage, NotNewFlg)
 
                             'タブページ追加
                             TabControl1.TabPages.Insert(ii, "")
@@ -277,7 +277,7 @@ Partial Public Class NJA000G02
         Try
 
             Dim Tg As Graphics = e.Graphics
-            Dim Tx As TabPage = CType(Me.TabControl1.TabPages.Item(e.Index), TabPage)
+            Dim Tx As TabPage = Me.TabControl1.TabPages.Item(e.Index)
             Dim Tb As Brush = Nothing
             Dim Fo As Font = New Font(Me.TabControl1.Font.Name, Me.TabControl1.Font.Size, FontStyle.Regular)
             Dim sf As StringFormat = New StringFormat()

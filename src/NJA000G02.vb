@@ -316,7 +316,7 @@ Partial Public Class NJA000G02
                             Index = dsYosiki.DtList.Count - 1 - No
                             TabControl1.TabPages.Insert(0, "")
                             TabControl1.TabPages(0).Controls.Add(oYosiki)
-                            TabDataBinding(dsYosiki.DdataSet.Tables.Item(dsYosiki.DtList.Item(Index)), oYosiki, 0)
+                            TabDataBinding(dsYosiki.DdataSet.Tables.Item(dsYosiki.DtList.Item(Index)), oYosiki, NotNewFlg)
                             LoadFromTabInit(dsYosiki.DdataSet.Tables.Item(dsYosiki.DtList.Item(Index)), oYosiki)
                             ' Only the table that was selected when saved, and only when
                             ' AllInputCheck is True, is captioned 作成中 and skips Check_Common.
@@ -358,7 +358,7 @@ Partial Public Class NJA000G02
             If TabControl1.TabCount = 0 Then
                 Dim newTable As DataTable = CreateYosikiDataTable()
                 Dim oYosiki As New Tab()
-                TabDataBinding(newTable, oYosiki, 1)
+                TabDataBinding(newTable, oYosiki, NewFlg)
                 ' Makes the bound initial row Unchanged, so it does not count as an edit.
                 newTable.AcceptChanges()
                 ' The name is "TableName" plus 17 digits (yyyyMMddHHmmssfff). A DataSet rejects

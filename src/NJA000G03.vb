@@ -127,7 +127,7 @@ Public Class NJA000G03
                         TabControl1.TabPages.Insert(0, "")
                         TabControl1.TabPages(0).Controls.Add(newDoctTabD) '新しいタブにタブ情報を入れる。
                         ''新しいタブにタブ情報入力する。
-                        DoctDataBinding(dsDoct.DdataSet.Tables.Item(dsDoct.DtList(iTabCount)), newDoctTabD, 0)
+                        DoctDataBinding(dsDoct.DdataSet.Tables.Item(dsDoct.DtList(iTabCount)), newDoctTabD, NotNewFlg)
                         LoadFromTabInit(dsDoct.DdataSet.Tables.Item(dsDoct.DtList(iTabCount)), newDoctTabD)
                         ' Only the tab that was selected when the state was saved may skip
                         ' checking. If AllInputCheck returns True for its table, the tab keeps the
@@ -168,7 +168,7 @@ Public Class NJA000G03
             If TabControl1.TabCount = 0 Then
                 Dim doctTabDt As DataTable = CreateDoctDataTable() '登録用データテーブル作成
                 newDoctTabD = New TabD
-                DoctDataBinding(doctTabDt, newDoctTabD, 1)
+                DoctDataBinding(doctTabDt, newDoctTabD, NewFlg)
                 doctTabDt.AcceptChanges()
                 ' The table name is the key stored in DtList and used to find the table in
                 ' DdataSet, so it must be unique. It carries a millisecond timestamp, and adding a
@@ -206,7 +206,7 @@ Public Class NJA000G03
             dtDoct.Rows.Add()
             ' For a new tab the buttons' current states are written into the row before binding,
             ' so the row starts out matching the screen.
-            If tempNewFlg = 1 Then  '新しいタブの場合
+            If tempNewFlg = NewFlg Then  '新しいタブの場合
                 dtDoct.Rows(0)("性別(男)") = BindTabD.rbtGender1.Checked
                 dtDoct.Rows(0)("性別(女)") = BindTabD.rbtGender2.Checked
                 dtDoct.Rows(0)("意見書種別(在宅)") = BindTabD.rbtAtHome.Checked
@@ -433,7 +433,7 @@ Public Class NJA000G03
             ' Suppresses TabControl1_Selecting while the new tab is inserted and selected.
             bCheckFlg = True
             Dim newDoctTabD As New TabD '新しいタブ情報を作成する
-            DoctDataBinding(doctTabDt, newDoctTabD, 1) '新しいタブにデータバインドする
+            DoctDataBinding(doctTabDt, newDoctTabD, NewFlg) '新しいタブにデータバインドする
             doctTabDt.AcceptChanges()
             doctTabDt.TableName = "TableName" & Now.ToString("yyyyMMddHHmmssfff")
             ' データセットにデータテーブルを追加する。
@@ -585,7 +585,7 @@ Public Class NJA000G03
             DoctDataTableCopy(iDataTable, newDoctDt)
             ' The copy is bound to the new panel, but the controls are then filled from the source
             ' table's row.
-            DoctDataBinding(newDoctDt, newDoctTabD, 0)
+            DoctDataBinding(newDoctDt, newDoctTabD, NotNewFlg)
             LoadFromTabInit(iDataTable, newDoctTabD)
             ' データセットにデータテーブルを追加する。
             newDoctDt.AcceptChanges()
@@ -1674,7 +1674,7 @@ Public Class NJA000G03
             ' 登録用データテーブルを作成する
             Dim doctTabDt As DataTable = CreateDoctDataTable()
             newTabD = New TabD
-            DoctDataBinding(doctTabDt, newTabD, 1)
+            DoctDataBinding(doctTabDt, newTabD, NewFlg)
             doctTabDt.AcceptChanges()
             doctTabDt.TableName = "TableName" & Now.ToString("yyyyMMddHHmmssfff")
             ' データセットにデータテーブルを追加する。
@@ -1924,7 +1924,7 @@ Public Class NJA000G03
                     ' have the same count.
                     For intLoop = 0 To dsDoct.DdataSet.Tables.Count - 1
                         newDoctTabD = New TabD
-                        DoctDataBinding(dsDoct.DdataSet.Tables.Item(dsDoct.DtList(intLoop)), newDoctTabD, 0)
+                        DoctDataBinding(dsDoct.DdataSet.Tables.Item(dsDoct.DtList(intLoop)), newDoctTabD, NotNewFlg)
                         TabControl1.TabPages.Insert(intLoop, "")
                         TabControl1.TabPages(intLoop).Controls.Add(newDoctTabD)
                         LoadFromTabInit(dsDoct.DdataSet.Tables.Item(dsDoct.DtList(intLoop)), newDoctTabD)
